@@ -1,0 +1,6 @@
+''' <summary>
+''' Confirmation dialog listing phone, message and SMS count per row before sending.
+''' </summary>
+Public Class VerificaSMS
+
+End Class
