@@ -137,6 +137,149 @@ Namespace My
                 Return CType(Me("VALREVOConnectionString"),String)
             End Get
         End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("new_sms_con.xml")>  _
+        Public ReadOnly Property Tablename() As String
+            Get
+                Return CType(Me("Tablename"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("C:\Windows\win.ini")>  _
+        Public ReadOnly Property ExampleFilePath() As String
+            Get
+                Return CType(Me("ExampleFilePath"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mysqlDatabase")>  _
+        Public ReadOnly Property ExampleNameDatabase() As String
+            Get
+                Return CType(Me("ExampleNameDatabase"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=C:\Projects-C#\TESTE.accdb")>  _
+        Public ReadOnly Property ExampleAccessStr() As String
+            Get
+                Return CType(Me("ExampleAccessStr"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=C:\Projects-C#\TESTE.mdf")>  _
+        Public ReadOnly Property ExampleSqlConnection() As String
+            Get
+                Return CType(Me("ExampleSqlConnection"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("sqlPathDefault")>  _
+        Public ReadOnly Property ExampleSqlName() As String
+            Get
+                Return CType(Me("ExampleSqlName"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("System.Data.OleDb")>  _
+        Public ReadOnly Property oledbProvider() As String
+            Get
+                Return CType(Me("oledbProvider"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Jet.OLEDB.4.0")>  _
+        Public ReadOnly Property oledbVersion() As String
+            Get
+                Return CType(Me("oledbVersion"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.ApplicationScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("ACE.OLEDB.12.0")>  _
+        Public ReadOnly Property oledb15Version() As String
+            Get
+                Return CType(Me("oledb15Version"),String)
+            End Get
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Data Source=(LocalDB)\v11.0;AttachDbFilename=|DataDirectory|\mydatabase.mdf;Integrat"& _ 
+            "ed Security=True")>  _
+        Public Property defaultNewConnectionSqlserver() As String
+            Get
+                Return CType(Me("defaultNewConnectionSqlserver"),String)
+            End Get
+            Set
+                Me("defaultNewConnectionSqlserver") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("New Connection String SqlServer")>  _
+        Public Property defaultSqlStringName() As String
+            Get
+                Return CType(Me("defaultSqlStringName"),String)
+            End Get
+            Set
+                Me("defaultSqlStringName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("Provider=Microsoft.ACE.OLE.12.0;Persist Security Info=False;Data Source=|DataDirect"& _ 
+            "ory|\mydatabase1.accdb")>  _
+        Public Property defaultNewAccessString() As String
+            Get
+                Return CType(Me("defaultNewAccessString"),String)
+            End Get
+            Set
+                Me("defaultNewAccessString") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("New Connection String Access")>  _
+        Public Property defaultAccessStringName() As String
+            Get
+                Return CType(Me("defaultAccessStringName"),String)
+            End Get
+            Set
+                Me("defaultAccessStringName") = value
+            End Set
+        End Property
+        
+        <Global.System.Configuration.UserScopedSettingAttribute(),  _
+         Global.System.Diagnostics.DebuggerNonUserCodeAttribute(),  _
+         Global.System.Configuration.DefaultSettingValueAttribute("mypgdatabase")>  _
+        Public Property defaultNamepostgreDatabase() As String
+            Get
+                Return CType(Me("defaultNamepostgreDatabase"),String)
+            End Get
+            Set
+                Me("defaultNamepostgreDatabase") = value
+            End Set
+        End Property
     End Class
 End Namespace
 

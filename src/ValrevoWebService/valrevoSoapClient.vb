@@ -128,8 +128,8 @@ Namespace ValrevoWebService
             Return MyBase.Channel.GetHistoricoCarregamentos(utilizador)
         End Function
         
-        Public Function GetTELVETRA() As String Implements SMS_Design.ValrevoWebService.valrevoSoap.GetTELVETRA
-            Return MyBase.Channel.GetTELVETRA
+        Public Function GetIFMB() As String Implements SMS_Design.ValrevoWebService.valrevoSoap.GetIFMB
+            Return MyBase.Channel.GetIFMB
         End Function
         
         Public Function getUserMsg(ByVal idUser As String) As System.Data.DataTable Implements SMS_Design.ValrevoWebService.valrevoSoap.getUserMsg
