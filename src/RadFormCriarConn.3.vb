@@ -23,8 +23,9 @@ Partial Public Class RadFormCriarConn
         End If
         ' The connection is only opened and closed as a test. Finally disposes it even when Open
         ' fails.
-        Dim conx As New System.Data.OleDb.OleDbConnection(s)
+        Dim conx As System.Data.OleDb.OleDbConnection = Nothing
         Try
+            conx = New System.Data.OleDb.OleDbConnection(s)
             conx.Open()
             conx.Close()
             MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
@@ -412,11 +413,12 @@ Partial Public Class RadFormCriarConn
 
 
             Try
-                RadDropDownList3.Items.Clear()
+                RadDropDownList6.Items.Clear()
 
+                ' SHOW DATABASES names its one column "Database".
                 Dim dt As DataTable = GetData(strConn, "show databases")
                 For Each row As DataRow In dt.Rows
-                    RadDropDownList3.Items.Add(row("name").ToString())
+                    RadDropDownList6.Items.Add(row(0).ToString())
                 Next
 
 
@@ -447,17 +449,15 @@ Partial Public Class RadFormCriarConn
 
 
             ' Only tests the file; strConn is not set here.
-            Using conn As New System.Data.OleDb.OleDbConnection(strExcelConn)
-                Try
+            Try
+                Using conn As New System.Data.OleDb.OleDbConnection(strExcelConn)
                     conn.Open()
                     conn.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
-                Catch ex As Exception
-                    MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                End Try
-
-
-            End Using
+                End Using
+            Catch ex As Exception
+                MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
+            End Try
         Else
             MsgBox("Tem de indicar primeiro o ficheiro excel!", MsgBoxStyle.Information, "Aviso...")
         End If

@@ -75,22 +75,22 @@ Partial Public Class RadFormCriarConn
             If RadCheckBox2.Checked = True Then
                 connection = String.Format("{0};Jet OLEDB:Database Password={1};", connection, RadTextBox10.Text)
             End If
-            Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                Try
+            Try
+                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
                     sqlConnection1.Open()
                     sqlConnection1.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
-                Catch ex As OleDbException
-                    If ex.ErrorCode = ("-2147217843") Then
-                        MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
-                        RadCheckBox2.Checked = True
-                    Else
-                        MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                    End If
-                Catch ex As Exception
+                End Using
+            Catch ex As OleDbException
+                If ex.ErrorCode = ("-2147217843") Then
+                    MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
+                    RadCheckBox2.Checked = True
+                Else
                     MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                End Try
-            End Using
+                End If
+            Catch ex As Exception
+                MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
+            End Try
         Else
             MsgBox("Tem de indicar primeiro o ficheiro access!", MsgBoxStyle.Information, "Aviso...")
         End If
@@ -204,22 +204,22 @@ Partial Public Class RadFormCriarConn
                 Exit Sub
             End If
 
-            Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                Try
+            Try
+                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
                     sqlConnection1.Open()
                     sqlConnection1.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
-                Catch ex As OleDbException
-                    If ex.ErrorCode = ("-2147217843") Then
-                        MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
-                        RadCheckBox2.Checked = True
-                    Else
-                        MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                    End If
-                Catch ex As Exception
+                End Using
+            Catch ex As OleDbException
+                If ex.ErrorCode = ("-2147217843") Then
+                    MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
+                    RadCheckBox2.Checked = True
+                Else
                     MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                End Try
-            End Using
+                End If
+            Catch ex As Exception
+                MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
+            End Try
         Else
             MsgBox("Tem de indicar primeiro o ficheiro csv!", MsgBoxStyle.Information, "Aviso...")
         End If
@@ -418,22 +418,22 @@ Partial Public Class RadFormCriarConn
         If Me.RadTextBox11.Text.Length > 0 Then
             ' The text is passed unchanged to OLE DB, so it must include its own Provider.
             Dim connection As String = Me.RadTextBox11.Text
-            Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                Try
+            Try
+                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
                     sqlConnection1.Open()
                     sqlConnection1.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
-                Catch ex As OleDbException
-                    If ex.ErrorCode = ("-2147217843") Then
-                        MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
-                        RadCheckBox2.Checked = True
-                    Else
-                        MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                    End If
-                Catch ex As Exception
+                End Using
+            Catch ex As OleDbException
+                If ex.ErrorCode = ("-2147217843") Then
+                    MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
+                    RadCheckBox2.Checked = True
+                Else
                     MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
-                End Try
-            End Using
+                End If
+            Catch ex As Exception
+                MsgBox("Erro na ligação!" & ex.Message, MsgBoxStyle.Information, "Erro...")
+            End Try
         Else
             MsgBox("Tem de construir a ligação! Veja a ajuda para saber como.", MsgBoxStyle.Information, "Aviso...")
         End If

@@ -78,6 +78,7 @@ Partial Public Class RadFormCriarConn
     ''' This stays empty until a table is chosen.
     ''' </summary>
     Dim choosenTable As String = ""
+    Private Const TIPPEDIDO As String = "TIPPEDIDO"
 
     ''' <summary>
     ''' These ADO.NET objects live at form level and are not part of components, so the Dispose

@@ -251,6 +251,16 @@ Public Class config
         End If
     End Sub
 
+    ''' <summary>
+    ''' Asks for a new connection string in OLE DB's Data Link dialog (COM class DataLinks). Gives ""
+    ''' when the user cancels.
+    ''' </summary>
+    Private Function NewConnectionString() As String
+        Dim ligacao As Object = CreateObject("DataLinks").PromptNew()
+        If ligacao Is Nothing Then Return ""
+        Return ligacao.ConnectionString
+    End Function
+
     Private Sub config_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
         Try
             TestarLigacao.Close()

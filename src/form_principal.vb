@@ -836,7 +836,7 @@ Partial Public Class form_principal
         StatusBar("")
     End Sub
 
-    Private Sub tb_nome_envio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs)
+    Private Sub tb_nome_envio_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_nome_envio.TextChanged
         If alterarJanela Then
             My.Settings.remetente = Me.tb_nome_envio.Text
             My.Settings.Save()

@@ -11,6 +11,20 @@ Public Class ContactsDatabaseTests
     End Sub
 
     <Fact>
+    Public Sub TestarLigacaoShowsBothErrorsWhenNeitherWayReachesTheDatabase()
+        Dim ui As New UiRun()
+        ui.Run(Sub()
+                   Dim f As New SMS_Design.TestarLigacao()
+                   f.conn = "Driver=NoSuchDriver;Database=x"
+                   f.query = "SELECT 1"
+                   f.Show()
+               End Sub)
+        Assert.Single(ui.Shown)
+        Assert.StartsWith("Erro...: Erro1: ", ui.Shown(0))
+        Assert.Contains("Erro2: ", ui.Shown(0))
+    End Sub
+
+    <Fact>
     Public Sub AnEditWrittenBackByUpdateDataSetIsReadAgain()
         Dim conn As String = NewContactsDatabase()
         Dim ligacao As New ClassSmsSend.IteSmsClass()

@@ -20,3 +20,91 @@ Public Module TestSupport
         Return conn
     End Function
 End Module
+
+''' <summary>
+''' Runs a test's steps on a thread of their own, as the program's UI thread, and answers the
+''' message boxes and dialogs that open meanwhile: each one is recorded as "caption: text" and
+''' handed to the next answer (for a message box, the button to press; for another window, what to
+''' do with it). With no answer left, a message box gets OK and a dialog is closed.
+''' </summary>
+Public Class UiRun
+    Public ReadOnly Shown As New List(Of String)
+    Private ReadOnly answers As New Queue(Of Object)
+    Private ReadOnly seen As New HashSet(Of Form)
+
+    Public Sub New(ByVal ParamArray answers() As Object)
+        For Each a As Object In answers
+            Me.answers.Enqueue(a)
+        Next
+    End Sub
+
+    Public Sub Run(ByVal steps As Action)
+        Dim failure As Exception = Nothing
+        Dim t As New Threading.Thread(
+            Sub()
+                Dim timer As New Timer() With {.Interval = 100}
+                AddHandler timer.Tick, AddressOf Answer
+                timer.Start()
+                Try
+                    steps()
+                Catch ex As Exception
+                    failure = ex
+                End Try
+                timer.Stop()
+                For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+                    f.Dispose()
+                Next
+            End Sub)
+        t.SetApartmentState(Threading.ApartmentState.STA)
+        t.Start()
+        If Not t.Join(120000) Then Throw New TimeoutException("The window steps did not end: " & String.Join(" | ", Shown))
+        If failure IsNot Nothing Then Throw New Exception(failure.ToString() & Environment.NewLine & "Shown: " & String.Join(" | ", Shown), failure)
+    End Sub
+
+    Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
+        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
+            If Not f.Modal OrElse Not f.Visible OrElse seen.Contains(f) Then Continue For
+            seen.Add(f)
+            Dim isMessageBox As Boolean = f.GetType().Name = "MessageBoxForm"
+            Dim text As String = If(isMessageBox, CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)), f.Name)
+            Shown.Add(f.Text & ": " & text)
+            Dim a As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
+            If TypeOf a Is Action(Of Form) Then
+                DirectCast(a, Action(Of Form))(f)
+            Else
+                f.DialogResult = If(a Is Nothing, If(isMessageBox, DialogResult.OK, DialogResult.Cancel), DirectCast(a, DialogResult))
+            End If
+        Next
+    End Sub
+End Class
+
+''' <summary>
+''' The service's stand-in, started once for the tests at the address of their app.config. Each test
+''' writes the whole state it needs into the stand-in's data file, which it reads at every call.
+''' </summary>
+Public Module ServiceStandIn
+    Private service As Process
+    Private ReadOnly dataFile As String = IO.Path.Combine(IO.Path.GetTempPath(), "smsdesign-service-" & Guid.NewGuid().ToString("N") & ".xml")
+
+    Public Sub ServiceState(ByVal rows As String, Optional ByVal settings As String = "")
+        Dim address As String = New SMS_Design.ValrevoWebService.valrevoSoapClient().Endpoint.Address.ToString()
+        IO.File.WriteAllText(dataFile, String.Format("<valrevo><settings><endereco>{0}</endereco>{1}</settings>{2}</valrevo>", address, settings, rows))
+        If service Is Nothing Then
+            Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ValrevoService.exe")
+            service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}""", exe, dataFile)) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            service.StandardOutput.ReadLine()
+            AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() service.Kill()
+        End If
+    End Sub
+
+    ''' <summary>A user of the stand-in; an empty password means one must be set first.</summary>
+    Public Function UserRow(ByVal id As Integer, ByVal username As String, ByVal pwd As String, ByVal saldo As Integer, Optional ByVal suspenso As Boolean = False) As String
+        Return String.Format("<users><id>{0}</id><nome>Nome {1}</nome><username>{1}</username><pwd>{2}</pwd><saldo>{3}</saldo><preco>0.06</preco><char_sms>160</char_sms><suspenso>{4}</suspenso></users>", id, username, pwd, saldo, suspenso.ToString().ToLower())
+    End Function
+
+    Public Function ServiceData() As DataSet
+        Dim d As New DataSet()
+        d.ReadXml(dataFile)
+        Return d
+    End Function
+End Module

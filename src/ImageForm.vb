@@ -1,0 +1,5 @@
+''' <summary>
+''' The borderless image window that splash places beside itself.
+''' </summary>
+Public Class ImageForm
+End Class

@@ -1,0 +1,17 @@
+Namespace My
+    ''' <summary>
+    ''' The program starts at the login window, splash, and ends when it closes.
+    ''' </summary>
+    Partial Friend Class MyApplication
+        Public Sub New()
+            MyBase.New(Global.Microsoft.VisualBasic.ApplicationServices.AuthenticationMode.Windows)
+            Me.EnableVisualStyles = True
+            Me.SaveMySettingsOnExit = True
+            Me.ShutdownStyle = Global.Microsoft.VisualBasic.ApplicationServices.ShutdownMode.AfterMainFormCloses
+        End Sub
+
+        Protected Overrides Sub OnCreateMainForm()
+            Me.MainForm = Global.SMS_Design.splash
+        End Sub
+    End Class
+End Namespace
