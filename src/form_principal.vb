@@ -100,9 +100,9 @@ Partial Public Class form_principal
         Me.Text = String.Format("VALREVO ({0})", versionActual)
 
         ' These are relative paths, resolved against the current directory, as is appPathConfig.
-        ' The trailing backslash is needed because file names are appended by plain concatenation.
-        userPathMsg = "calvedex\valrevo\mensagens\"
-        userPathConfig = "calvedex\valrevo\config\"
+        ' The trailing separator is needed because file names are appended by plain concatenation.
+        userPathMsg = IO.Path.Combine("calvedex", "valrevo", "mensagens") & IO.Path.DirectorySeparatorChar
+        userPathConfig = IO.Path.Combine("calvedex", "valrevo", "config") & IO.Path.DirectorySeparatorChar
 
         appPathConfig = System.Environment.CurrentDirectory
 

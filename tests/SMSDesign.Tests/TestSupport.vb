@@ -42,6 +42,7 @@ Public Class UiRun
         Dim failure As Exception = Nothing
         Dim t As New Threading.Thread(
             Sub()
+                WindowsFormsSynchronizationContext.AutoInstall = False
                 Dim timer As New Timer() With {.Interval = 100}
                 AddHandler timer.Tick, AddressOf Answer
                 timer.Start()
@@ -70,7 +71,8 @@ Public Class UiRun
             Shown.Add(f.Text & ": " & text)
             Dim a As Object = If(answers.Count > 0, answers.Dequeue(), Nothing)
             If TypeOf a Is Action(Of Form) Then
-                DirectCast(a, Action(Of Form))(f)
+                ' Run outside the timer's Tick, so the windows that the steps open are answered too.
+                f.BeginInvoke(a, f)
             Else
                 f.DialogResult = If(a Is Nothing, If(isMessageBox, DialogResult.OK, DialogResult.Cancel), DirectCast(a, DialogResult))
             End If
@@ -91,9 +93,10 @@ Public Module ServiceStandIn
         IO.File.WriteAllText(dataFile, String.Format("<valrevo><settings><endereco>{0}</endereco>{1}</settings>{2}</valrevo>", address, settings, rows))
         If service Is Nothing Then
             Dim exe As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ValrevoService.exe")
-            service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}""", exe, dataFile)) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True})
+            service = Process.Start(New ProcessStartInfo("mono", String.Format("""{0}"" ""{1}""", exe, dataFile)) With {.UseShellExecute = False, .RedirectStandardInput = True, .RedirectStandardOutput = True, .RedirectStandardError = True})
             service.StandardOutput.ReadLine()
             AddHandler AppDomain.CurrentDomain.DomainUnload, Sub() service.Kill()
+            AddHandler AppDomain.CurrentDomain.ProcessExit, Sub() service.Kill()
         End If
     End Sub
 
@@ -106,5 +109,36 @@ Public Module ServiceStandIn
         Dim d As New DataSet()
         d.ReadXml(dataFile)
         Return d
+    End Function
+End Module
+
+''' <summary>
+''' The program as its user starts it: the login window (the main form), in a folder of the test's
+''' own, since the program keeps its user folders under the current one.
+''' </summary>
+Public Module Program
+    Public Function StartProgram() As SMS_Design.splash
+        Environment.CurrentDirectory = IO.Directory.CreateDirectory(IO.Path.Combine(IO.Path.GetTempPath(), "smsdesign-" & Guid.NewGuid().ToString("N"))).FullName
+        Dim login As SMS_Design.splash = SMS_Design.My.MyProject.Forms.splash
+        login.Show()
+        Return login
+    End Function
+
+    Public Sub Entrar(ByVal login As SMS_Design.splash, ByVal user As String, ByVal pwd As String)
+        login.tb_user.Text = user
+        login.tb_pwd.Text = pwd
+        login.bt_login.PerformClick()
+    End Sub
+
+    ''' <summary>The answer that works in the main window once the login opens it, then switches user.</summary>
+    Public Function InMainWindow(ByVal steps As Action(Of SMS_Design.form_principal)) As Action(Of Form)
+        Return Sub(f)
+                   Dim main As SMS_Design.form_principal = DirectCast(f, SMS_Design.form_principal)
+                   Try
+                       steps(main)
+                   Finally
+                       main.MudarDeUtilizadorToolStripMenuItem.PerformClick()
+                   End Try
+               End Sub
     End Function
 End Module
