@@ -259,6 +259,9 @@ Public Class splash
                     ' Blocks until the main window closes. muda_user decides between going back to
                     ' the login and closing.
                     form_principal.ShowDialog()
+                    ' Under Mono the main window, hidden rather than closed when the user switches,
+                    ' leaves this window disabled.
+                    Me.Enabled = True
 
                     PLoading.Hide()
                     TableLayoutPanel2.Controls.Add(pValrevo, 0, 2)

@@ -63,9 +63,11 @@ Public Class UiRun
     End Sub
 
     Private Sub Answer(ByVal sender As Object, ByVal e As EventArgs)
-        For Each f As Form In Application.OpenForms.Cast(Of Form).ToList()
-            If Not f.Modal OrElse Not f.Visible OrElse seen.Contains(f) Then Continue For
+        ' Only the top window takes input: a window under a message box waits for it.
+        Dim f As Form = Application.OpenForms.Cast(Of Form).LastOrDefault(Function(o) o.Modal AndAlso o.Visible)
+        If f IsNot Nothing AndAlso Not seen.Contains(f) Then
             seen.Add(f)
+            AddHandler f.VisibleChanged, Sub() seen.Remove(f)
             Dim isMessageBox As Boolean = f.GetType().Name = "MessageBoxForm"
             Dim text As String = If(isMessageBox, CStr(f.GetType().GetField("msgbox_text", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(f)), f.Name)
             Shown.Add(f.Text & ": " & text)
@@ -76,7 +78,7 @@ Public Class UiRun
             Else
                 f.DialogResult = If(a Is Nothing, If(isMessageBox, DialogResult.OK, DialogResult.Cancel), DirectCast(a, DialogResult))
             End If
-        Next
+        End If
     End Sub
 End Class
 
