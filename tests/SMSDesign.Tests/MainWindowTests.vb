@@ -209,6 +209,7 @@ Public Class MainWindowTests
     <Fact>
     Public Sub TheWindowSizeAndSenderAreRemembered()
         ServiceState(UserRow(1, "ana", "segredo", 10))
+        SMS_Design.My.MySettings.Default.remetente = ""
         Dim ui As New UiRun(InMainWindow(
             Sub(main)
                 main.Size = New Drawing.Size(900, 650)
