@@ -44,7 +44,7 @@ Module Programa
         Ficheiro = Path.GetFullPath(If(args.Length > 0, args(0), Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "ValrevoService.xml")))
         Dim endereco As String = Fazer(Function(d) S(d, "endereco").ToString)
         Dim host As New ServiceHost(GetType(Servico), New Uri(endereco))
-        host.AddServiceEndpoint(GetType(ValrevoWebService.valrevoSoap), New BasicHttpBinding(), "").Behaviors.Add(New SemManterLigacao())
+        host.AddServiceEndpoint(GetType(ValrevoWebService.valrevoSoap), New BasicHttpBinding(), "")
         host.Open()
         Console.WriteLine("A escutar em " & endereco & " (dados: " & Ficheiro & ")")
         ' Enter ends it; with stdin closed ReadLine gives Nothing at once, so it runs until killed.
@@ -334,30 +334,3 @@ Public Class Servico
     End Function
 End Class
 
-' Each reply closes its connection: under Mono a client that reuses one may wait for ever.
-Public Class SemManterLigacao
-    Implements Description.IEndpointBehavior, Dispatcher.IDispatchMessageInspector
-
-    Public Sub ApplyDispatchBehavior(ByVal e As Description.ServiceEndpoint, ByVal d As Dispatcher.EndpointDispatcher) Implements Description.IEndpointBehavior.ApplyDispatchBehavior
-        d.DispatchRuntime.MessageInspectors.Add(Me)
-    End Sub
-
-    Public Sub BeforeSendReply(ByRef reply As Channels.Message, ByVal state As Object) Implements Dispatcher.IDispatchMessageInspector.BeforeSendReply
-        Dim p As New Channels.HttpResponseMessageProperty()
-        p.Headers.Add(Net.HttpResponseHeader.Connection, "close")
-        reply.Properties(Channels.HttpResponseMessageProperty.Name) = p
-    End Sub
-
-    Public Function AfterReceiveRequest(ByRef request As Channels.Message, ByVal c As IClientChannel, ByVal i As InstanceContext) As Object Implements Dispatcher.IDispatchMessageInspector.AfterReceiveRequest
-        Return Nothing
-    End Function
-
-    Public Sub AddBindingParameters(ByVal e As Description.ServiceEndpoint, ByVal p As Channels.BindingParameterCollection) Implements Description.IEndpointBehavior.AddBindingParameters
-    End Sub
-
-    Public Sub ApplyClientBehavior(ByVal e As Description.ServiceEndpoint, ByVal r As Dispatcher.ClientRuntime) Implements Description.IEndpointBehavior.ApplyClientBehavior
-    End Sub
-
-    Public Sub Validate(ByVal e As Description.ServiceEndpoint) Implements Description.IEndpointBehavior.Validate
-    End Sub
-End Class
