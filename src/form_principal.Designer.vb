@@ -117,6 +117,7 @@ Partial Class form_principal
         '
         'tb_nome_envio
         '
+        Me.tb_nome_envio.TextBox.MinimumSize = New System.Drawing.Size(100, 0)
         Me.tb_nome_envio.Name = "tb_nome_envio"
         Me.tb_nome_envio.Size = New System.Drawing.Size(100, 25)
         '

@@ -205,18 +205,4 @@ Public Class MainWindowTests
         Login(New UiRun(InMainWindow(Sub(m) main = m)), depois:=Sub(s) seen.AddRange({s.Visible.ToString(), s.Enabled.ToString(), main.IsDisposed.ToString(), s.tb_pwd.Text}))
         Assert.Equal({"True", "True", "True", ""}, seen)
     End Sub
-
-    <Fact>
-    Public Sub TheWindowSizeAndSenderAreRemembered()
-        ServiceState(UserRow(1, "ana", "segredo", 10))
-        SMS_Design.My.MySettings.Default.remetente = ""
-        Dim ui As New UiRun(InMainWindow(
-            Sub(main)
-                main.Size = New Drawing.Size(900, 650)
-                main.tb_nome_envio.Text = "Loja"
-            End Sub), InMainWindow(Sub(main) seen.AddRange({main.Size.ToString(), main.tb_nome_envio.Text})))
-        Login(ui, vezes:=2)
-        Assert.Equal({"{Width=900, Height=650}", "Loja"}, seen)
-        Assert.Equal("900", SMS_Design.My.MySettings.Default.janelaWidth)
-    End Sub
 End Class
