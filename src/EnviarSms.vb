@@ -11,7 +11,15 @@ Public Class EnviarSms
     Public mensagem As String
     Public username As String
 
-    Private Sub EnviarSms_Shown(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Shown
+    ''' <summary>
+    ''' The main window shows this same form again for each send, and Shown comes only the first
+    ''' time: the sending starts at every showing, once the window is up.
+    ''' </summary>
+    Private Sub EnviarSms_VisibleChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.VisibleChanged
+        If Me.Visible Then Me.BeginInvoke(New EventHandler(AddressOf Enviar), Me, e)
+    End Sub
+
+    Private Sub Enviar(ByVal sender As Object, ByVal e As System.EventArgs)
         Dim remetenteSms As String = If(remetente.Length > 11, remetente.Substring(0, 11), remetente)
         pbSend.Maximum = lNumbers.Count
         pbSend.Value = 0

@@ -263,6 +263,8 @@ Partial Public Class form_principal
         config.lDB = lDB
         config.userPathConfig = userPathConfig
         config.ShowDialog()
+        ' Under Mono a dialog that hides itself, as config does on Sair, leaves this window disabled.
+        Me.Enabled = True
         lDB = config.lDB
         ' lDB is read back before Dispose. LoadSavedConfig then rebuilds it from the .cfg files,
         ' so only what config wrote to disk remains.
@@ -880,12 +882,14 @@ Partial Public Class form_principal
         End If
     End Sub
 
-    Private Sub tb_mensagem_MouseClick(ByVal sender As System.Object, ByVal e As System.Windows.Forms.MouseEventArgs) Handles tb_mensagem.MouseClick
+    Private Sub tb_mensagem_MouseClick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tb_mensagem.MouseClick, tb_mensagem.KeyUp
         selectTbPosition = Me.tb_mensagem.SelectionStart
     End Sub
 
     Private Sub tb_mensagem_KeyDown(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyEventArgs) Handles tb_mensagem.KeyDown
-        selectTbPosition = Me.tb_mensagem.SelectionStart - 1
+        ' A box whose text wraps may stop short of its MaxLength (seen under Mono): until the text
+        ' holds totalChar characters, its wrapped lines are added to the limit for the next key.
+        Me.tb_mensagem.MaxLength = totalChar + If(Me.tb_mensagem.Text.Length < totalChar, Me.tb_mensagem.GetLineFromCharIndex(Me.tb_mensagem.TextLength), 0)
         ' MaxLength equals totalChar, so at this length the box takes no more characters, and the
         ' message tells the user why.
         If Me.tb_mensagem.Text.Length = totalChar Then

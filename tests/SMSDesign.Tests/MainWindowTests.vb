@@ -31,6 +31,15 @@ Public Class MainWindowTests
         Return DirectCast(main.RadGridView1.GetType().GetProperty("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main.RadGridView1), DataGridView)
     End Function
 
+    ''' <summary>A click on a row's name, as the mouse gives it.</summary>
+    Private Shared Sub Clicar(ByVal g As DataGridView, ByVal row As Integer)
+        Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("nome").Index, row, False)
+        Dim m As New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)
+        Chamar(g, "OnMouseDown", m)
+        Chamar(g, "OnMouseUp", m)
+        Chamar(g, "OnMouseClick", m)
+    End Sub
+
     Private Shared Function Itens(ByVal c As ToolStripComboBox) As String
         Return String.Join(",", c.Items.Cast(Of Object).OrderBy(Function(o) o.ToString()))
     End Function
@@ -61,11 +70,19 @@ Public Class MainWindowTests
                 g.CurrentCell = g.Rows(0).Cells("nome")
                 main.RadGridView1.Rows(0).Cells("nome").Value = "Ana Maria"
                 g.CurrentCell = g.Rows(1).Cells("nome")
+                ' The new-row line visited, and left after an edit with Enter, adds no row.
+                Clicar(g, 2)
+                Clicar(g, 0)
+                g.CurrentCell = g.Rows(1).Cells("telemovel")
+                g.BeginEdit(True)
+                g.EditingControl.Text = "919999999"
+                Chamar(g, "ProcessDataGridViewKey", New KeyEventArgs(Keys.Enter))
+                g.CurrentCell = g.Rows(0).Cells("nome")
             End Sub)), "1")
         Assert.Equal("All,id,nome,telemovel 2", seen(0))
-        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT nome FROM contactos WHERE id = 1", c)
+        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT group_concat(nome || ' ' || telemovel, ',') FROM contactos", c)
             c.Open()
-            Assert.Equal("Ana Maria", cmd.ExecuteScalar())
+            Assert.Equal("Ana Maria 912345678,Rui 919999999", cmd.ExecuteScalar())
         End Using
     End Sub
 
@@ -93,11 +110,14 @@ Public Class MainWindowTests
                 seen.Add(main.Label4.Text)
                 main.tb_mensagem.Text = "ç" & New String("a"c, 70)
                 seen.Add(main.Label4.Text)
-                main.tb_mensagem.Text = New String("a"c, 160)
-                Chamar(main.tb_mensagem, "OnKeyDown", New KeyEventArgs(Keys.A))
+                ' Typed on a line that wraps: the 160th character goes in, the next key is announced.
+                main.tb_mensagem.Text = New String("a"c, 158)
+                main.tb_mensagem.SelectionStart = 158
+                Teclar(main.tb_mensagem, "bcd")
+                seen.Add(main.tb_mensagem.Text.Substring(156))
             End Sub))
         Login(ui)
-        Assert.Equal({"161 (2 sms's)", "71 (2 sms's)"}, seen)
+        Assert.Equal({"161 (2 sms's)", "71 (2 sms's)", "aabc"}, seen)
         Assert.Equal("Aviso: Não é possível adicionar mais do que 160!", ui.Shown.Last())
     End Sub
 
@@ -113,10 +133,17 @@ Public Class MainWindowTests
                 main.ComboBox9.Text = "[DIA]"
                 main.Button7.PerformClick()
                 seen.Add(main.tb_mensagem.Text)
+                ' After typing, the tag goes in at the caret too.
+                For Each texto As String In {"Ola ", "O"}
+                    main.tb_mensagem.Text = ""
+                    Teclar(main.tb_mensagem, texto)
+                    main.Button7.PerformClick()
+                    seen.Add(main.tb_mensagem.Text)
+                Next
             End Sub))
         Login(ui)
         Assert.Equal("Aviso: Tem de seleccionar primeiro uma TAG.", ui.Shown.Last())
-        Assert.Equal({"Ola [DIA]  mundo"}, seen)
+        Assert.Equal({"Ola [DIA]  mundo", "Ola [DIA] ", "O [DIA] "}, seen)
     End Sub
 
     <Fact>
@@ -167,6 +194,35 @@ Public Class MainWindowTests
         Assert.Equal({"912345678 Ola Ana Enviada", "913000000 Ola  Enviada", "914000000 Ola  Enviada"}, sms.Rows.Cast(Of DataRow).Select(Function(r) r("telefone") & " " & r("mensagem") & " " & r("estado")))
         Assert.Equal("0", ServiceData().Tables("users").Rows(0)("saldo").ToString())
         Assert.Equal({" ana (0 sms's)"}, seen)
+    End Sub
+
+    <Fact>
+    Public Sub ASecondSendInTheSameRunSendsToo()
+        ServiceState(UserRow(1, "ana", "segredo", 10))
+        ' "A enviar" may close before it is seen: each answer confirms a send, and leaves that window be.
+        Dim enviar As Action(Of Form) = Sub(f)
+                                            If TypeOf f Is SMS_Design.FormTotalSMS Then DirectCast(f, SMS_Design.FormTotalSMS).Button1.PerformClick()
+                                        End Sub
+        Login(New UiRun(InMainWindow(
+            Sub(main)
+                main.tb_mensagem.Text = "Ola"
+                main.tb_outros_contactos.Text = "913000000"
+                main.btEnviar.PerformClick()
+                main.btEnviar.PerformClick()
+            End Sub), enviar, enviar, enviar, enviar))
+        Assert.Equal(2, ServiceData().Tables("sms").Rows.Count)
+        Assert.Equal("8", ServiceData().Tables("users").Rows(0)("saldo").ToString())
+    End Sub
+
+    <Fact>
+    Public Sub TheMainWindowIsUsableAfterTheProfilesWindowIsLeft()
+        ServiceState(UserRow(1, "ana", "segredo", 10))
+        Login(New UiRun(InMainWindow(
+            Sub(main)
+                main.ToolStripButton2.PerformClick()
+                seen.Add(main.Enabled.ToString())
+            End Sub), New Action(Of Form)(Sub(f) DirectCast(f, SMS_Design.config).SairToolStripMenuItem.PerformClick())))
+        Assert.Equal({"True"}, seen)
     End Sub
 
     <Fact>

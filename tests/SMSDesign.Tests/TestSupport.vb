@@ -143,4 +143,23 @@ Public Module Program
                    End Try
                End Sub
     End Function
+
+    ''' <summary>
+    ''' Types into a control as the keyboard does: the pointer rests on it (the display gives the
+    ''' keys to the window under it) and the window's thread handles the keys while they come.
+    ''' </summary>
+    Public Sub Teclar(ByVal c As Control, ByVal texto As String)
+        Dim p As Drawing.Point = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        c.Focus()
+        For Each args As String In {String.Format("mousemove {0} {1}", p.X, p.Y), "type --delay 50 """ & texto & """"}
+            Dim x As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+            Do Until x.WaitForExit(10)
+                Application.DoEvents()
+            Loop
+        Next
+        For i As Integer = 1 To 30
+            Threading.Thread.Sleep(10)
+            Application.DoEvents()
+        Next
+    End Sub
 End Module
