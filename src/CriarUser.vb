@@ -81,10 +81,10 @@ Public Class CriarUser
 
     ''' <summary>
     ''' Nine digits, with the first eight weighted 9 down to 2. For example, 123456789 sums to 156,
-    ''' and 156 mod 11 = 2, so the check digit is 11 - 2 = 9. A non-digit makes Integer.Parse throw.
+    ''' and 156 mod 11 = 2, so the check digit is 11 - 2 = 9. Anything but nine digits is not valid.
     ''' </summary>
     Private Function isValidNIF(ByVal contrib As String) As Boolean
-        If contrib.Length <> 9 Then
+        If Not contrib Like "#########" Then
             Return False
         End If
 

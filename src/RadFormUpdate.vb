@@ -1,7 +1,7 @@
 ''' <summary>
 ''' Offers the newer version. Actualizar downloads urlDownload, keeps the running program as
-''' VALREVO_OLD.exe (deleted by splash at the next start), puts the download under the program's
-''' name, starts it and ends this one.
+''' VALREVO_OLD.exe in the current folder (where splash deletes it at the next start), puts the
+''' download under the program's name, starts it and ends this one.
 ''' </summary>
 Public Class RadFormUpdate
     Public oldVersion As String = ""
@@ -18,7 +18,7 @@ Public Class RadFormUpdate
         Try
             Me.Cursor = Cursors.WaitCursor
             Dim exe As String = Application.ExecutablePath
-            Dim oldFile As String = System.IO.Path.Combine(System.IO.Path.GetDirectoryName(exe), "VALREVO_OLD.exe")
+            Dim oldFile As String = System.IO.Path.GetFullPath("VALREVO_OLD.exe")
             Dim temp As String = System.IO.Path.GetTempFileName()
             Using wc As New System.Net.WebClient
                 wc.DownloadFile(urlDownload, temp)

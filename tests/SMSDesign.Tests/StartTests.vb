@@ -75,9 +75,11 @@ Public Class StartTests
                 c.tb_nome.Text = "Nova Conta"
                 c.tb_morada.Text = "Rua 1"
                 c.tb_email.Text = "nova@exemplo.pt"
-                c.tb_nif.Text = "123456780"
-                c.tb_nif.Focus()
-                c.tb_user.Focus()
+                For Each nif As String In {"123456780", "12345678A"}
+                    c.tb_nif.Text = nif
+                    c.tb_nif.Focus()
+                    c.tb_user.Focus()
+                Next
                 c.tb_nif.Text = "123456789"
                 c.tb_user.Text = "ana"
                 c.tb_pwd.Text = "a"
@@ -96,6 +98,7 @@ Public Class StartTests
                    Assert.Equal("a", login.tb_pwd.Text)
                End Sub)
         Assert.Equal({"Erro: Os campos marcados com (*) são de preenchimento obrigatório.",
+                      "NIF Inválido: O NIF (número de identificação fiscal - vulgar número de contribuinte) não é válido!",
                       "NIF Inválido: O NIF (número de identificação fiscal - vulgar número de contribuinte) não é válido!",
                       "Erro: As passwords não são iguais.",
                       "Aviso...: O utilizador escolhido já existe. Por favor insira outro.",
