@@ -363,9 +363,21 @@ Namespace Telerik.WinControls.UI
                 inCellValidated = False
             End Try
         End Sub
-        ''' <summary>A row left is written to its data source before RowValidated.</summary>
+        ''' <summary>
+        ''' A row left is written to its data source before RowValidated. Entering the new-row line
+        ''' begins a new row in the source; while it is pending, only leaving that row ends it, and it
+        ''' is kept only when something was typed into it.
+        ''' </summary>
         Private Sub Grid_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.RowLeave
-            If Grid.DataSource IsNot Nothing Then Grid.BindingContext(Grid.DataSource, Grid.DataMember).EndCurrentEdit()
+            If Grid.DataSource IsNot Nothing Then
+                Dim source As BindingManagerBase = Grid.BindingContext(Grid.DataSource, Grid.DataMember)
+                Dim added As DataRowView = TryCast(If(source.Count > 0, source.Current, Nothing), DataRowView)
+                If added Is Nothing OrElse Not added.IsNew Then
+                    source.EndCurrentEdit()
+                ElseIf e.RowIndex = source.Position Then
+                    If added.Row.ItemArray.All(Function(v) IsDBNull(v)) Then source.CancelCurrentEdit() Else source.EndCurrentEdit()
+                End If
+            End If
             RaiseEvent RowValidated(Me, New RowValidatedEventArgs())
         End Sub
         Private Sub Grid_ColumnHeaderMouseClick(sender As Object, e As DataGridViewCellMouseEventArgs) Handles Grid.ColumnHeaderMouseClick

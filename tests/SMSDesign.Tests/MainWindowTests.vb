@@ -34,10 +34,8 @@ Public Class MainWindowTests
     ''' <summary>A click on a row's name, as the mouse gives it.</summary>
     Private Shared Sub Clicar(ByVal g As DataGridView, ByVal row As Integer)
         Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("nome").Index, row, False)
-        Dim m As New MouseEventArgs(MouseButtons.Left, 1, r.X + 5, r.Y + 5, 0)
-        Chamar(g, "OnMouseDown", m)
-        Chamar(g, "OnMouseUp", m)
-        Chamar(g, "OnMouseClick", m)
+        Dim p As Drawing.Point = g.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
+        Xdo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
     End Sub
 
     Private Shared Function Itens(ByVal c As ToolStripComboBox) As String
@@ -70,19 +68,21 @@ Public Class MainWindowTests
                 g.CurrentCell = g.Rows(0).Cells("nome")
                 main.RadGridView1.Rows(0).Cells("nome").Value = "Ana Maria"
                 g.CurrentCell = g.Rows(1).Cells("nome")
-                ' The new-row line visited, and left after an edit with Enter, adds no row.
-                Clicar(g, 2)
+                ' A name typed on the new-row line adds a row; the line visited, or reached with Enter
+                ' after an edit, adds none.
+                Clicar(g, g.NewRowIndex)
+                Xdo("type Ze")
                 Clicar(g, 0)
-                g.CurrentCell = g.Rows(1).Cells("telemovel")
-                g.BeginEdit(True)
-                g.EditingControl.Text = "919999999"
-                Chamar(g, "ProcessDataGridViewKey", New KeyEventArgs(Keys.Enter))
-                g.CurrentCell = g.Rows(0).Cells("nome")
+                Clicar(g, g.NewRowIndex)
+                Clicar(g, 0)
+                Clicar(g, 1)
+                Xdo("type Rita", "key Return")
+                Clicar(g, 0)
             End Sub)), "1")
         Assert.Equal("All,id,nome,telemovel 2", seen(0))
-        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT group_concat(nome || ' ' || telemovel, ',') FROM contactos", c)
+        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT group_concat(nome, ',') FROM contactos", c)
             c.Open()
-            Assert.Equal("Ana Maria 912345678,Rui 919999999", cmd.ExecuteScalar())
+            Assert.Equal("Ana Maria,Rita,Ze", cmd.ExecuteScalar())
         End Using
     End Sub
 

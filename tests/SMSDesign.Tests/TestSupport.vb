@@ -145,14 +145,12 @@ Public Module Program
     End Function
 
     ''' <summary>
-    ''' Types into a control as the keyboard does: the pointer rests on it (the display gives the
-    ''' keys to the window under it) and the window's thread handles the keys while they come.
+    ''' Gives xdotool's mouse and keys to the display while the window's thread handles them; keys go
+    ''' to the window under the pointer.
     ''' </summary>
-    Public Sub Teclar(ByVal c As Control, ByVal texto As String)
-        Dim p As Drawing.Point = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
-        c.Focus()
-        For Each args As String In {String.Format("mousemove {0} {1}", p.X, p.Y), "type --delay 50 """ & texto & """"}
-            Dim x As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False})
+    Public Sub Xdo(ByVal ParamArray args() As String)
+        For Each a As String In args
+            Dim x As Process = Process.Start(New ProcessStartInfo("xdotool", a) With {.UseShellExecute = False})
             Do Until x.WaitForExit(10)
                 Application.DoEvents()
             Loop
@@ -161,5 +159,12 @@ Public Module Program
             Threading.Thread.Sleep(10)
             Application.DoEvents()
         Next
+    End Sub
+
+    ''' <summary>Types into a control as the keyboard does.</summary>
+    Public Sub Teclar(ByVal c As Control, ByVal texto As String)
+        Dim p As Drawing.Point = c.PointToScreen(New Drawing.Point(c.Width \ 2, c.Height \ 2))
+        c.Focus()
+        Xdo(String.Format("mousemove {0} {1}", p.X, p.Y), "type --delay 50 """ & texto & """")
     End Sub
 End Module
