@@ -91,11 +91,4 @@ Public Class OwnProcessTests
         saved.Load(IO.Directory.GetFiles(IO.Path.Combine(folder, "data"), "user.config", IO.SearchOption.AllDirectories).Single())
         Assert.Equal({"ana", size.Width.ToString(), size.Height.ToString(), "Loja"}, {"username", "janelaWidth", "janelaHeight", "remetente"}.Select(Function(n) saved.SelectSingleNode("//setting[@name='" & n & "']/value")?.InnerText))
     End Sub
-
-    Private Function XDoTool(ByVal args As String) As String
-        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
-        Dim output As String = p.StandardOutput.ReadToEnd()
-        p.WaitForExit()
-        Return output.Trim()
-    End Function
 End Class

@@ -144,16 +144,21 @@ Public Module Program
                End Sub
     End Function
 
+    ''' <summary>Runs xdotool, which drives the display's mouse and keys, and gives what it prints.</summary>
+    Public Function XDoTool(ByVal args As String) As String
+        Dim p As Process = Process.Start(New ProcessStartInfo("xdotool", args) With {.UseShellExecute = False, .RedirectStandardOutput = True})
+        Dim output As String = p.StandardOutput.ReadToEnd()
+        p.WaitForExit()
+        Return output.Trim()
+    End Function
+
     ''' <summary>
-    ''' Gives xdotool's mouse and keys to the display while the window's thread handles them; keys go
+    ''' Runs xdotool from the window's thread, which then handles the mouse and keys given; keys go
     ''' to the window under the pointer.
     ''' </summary>
     Public Sub Xdo(ByVal ParamArray args() As String)
         For Each a As String In args
-            Dim x As Process = Process.Start(New ProcessStartInfo("xdotool", a) With {.UseShellExecute = False})
-            Do Until x.WaitForExit(10)
-                Application.DoEvents()
-            Loop
+            XDoTool(a)
         Next
         For i As Integer = 1 To 30
             Threading.Thread.Sleep(10)
