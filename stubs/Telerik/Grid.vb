@@ -255,13 +255,67 @@ Namespace Telerik.WinControls.UI
     End Class
 
     ''' <summary>
+    ''' Mono's DataGridView begins a new row in its source whenever the current cell lands on the new-row line,
+    ''' also when ending or cancelling the new row's edit moves it there on the way to another cell; it takes
+    ''' the line away with the current cell still on it, which cancels the row being begun and begins it
+    ''' twice, writing the first, empty; and a move within an untouched new row cancels the row under the
+    ''' cell moved to. Here a row is begun only when the line was where the current cell was sent, once that
+    ''' move is over, with the current cell off the line, which it also leaves before a move within the line.
+    ''' </summary>
+    Friend Class NewRowGrid
+        Inherits DataGridView
+        Private depth As Integer
+        Private toLine, begin, mouse As Boolean
+        ''' <summary>The row clicked, while the click is handled; otherwise -1.</summary>
+        Friend Clicked As Integer = -1
+        Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
+            mouse = True
+            Clicked = HitTest(e.X, e.Y).RowIndex
+            Try
+                MyBase.OnMouseDown(e)
+            Finally
+                mouse = False
+                Clicked = -1
+            End Try
+        End Sub
+        Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            If depth = 0 Then
+                Dim line As Boolean = rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso (throughMouseClick OrElse Not mouse)
+                If line AndAlso rowIndex > 0 AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex AndAlso Not IsCurrentCellInEditMode Then
+                    CurrentCell = Rows(rowIndex - 1).Cells(CurrentCell.ColumnIndex)
+                End If
+                toLine = line
+                begin = False
+            End If
+            depth += 1
+            Dim moved As Boolean
+            Try
+                moved = MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
+            Finally
+                depth -= 1
+            End Try
+            If depth = 0 AndAlso begin Then
+                begin = False
+                If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
+                    CurrentCell = If(NewRowIndex > 0, Rows(NewRowIndex - 1).Cells(CurrentCell.ColumnIndex), Nothing)
+                End If
+                MyBase.OnUserAddedRow(New DataGridViewRowEventArgs(Rows(NewRowIndex)))
+            End If
+            Return moved
+        End Function
+        Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
+            begin = toLine
+        End Sub
+    End Class
+
+    ''' <summary>
     ''' A grid over a DataGridView. A tick is committed as soon as it is made, so CellValueChanged comes while
     ''' ActiveEditor is the tick box's editor; an empty grid shows the current grid provider's NoDataText.
     ''' </summary>
     Public Class RadGridView
         Inherits Panel
         Implements ISupportInitialize
-        Friend WithEvents Grid As New DataGridView With {.Dock = DockStyle.Fill}
+        Friend WithEvents Grid As New NewRowGrid With {.Dock = DockStyle.Fill}
         Private checkEditor As RadCheckBoxEditor
         Private inCellValueChanged, inCellValidated As Boolean
         Public Event CellValueChanged(sender As Object, e As GridViewCellEventArgs)
@@ -327,7 +381,9 @@ Namespace Telerik.WinControls.UI
         Public Sub BeginEdit()
             Grid.BeginEdit(False)
         End Sub
+        ''' <summary>Called by a CellValueChanged handler while the grid itself is committing the cell, it leaves the ending to the grid.</summary>
         Public Sub EndEdit()
+            If inCellValueChanged AndAlso checkEditor Is Nothing Then Return
             Grid.EndEdit()
         End Sub
 
@@ -365,8 +421,9 @@ Namespace Telerik.WinControls.UI
         End Sub
         ''' <summary>
         ''' A row left is written to its data source before RowValidated. Entering the new-row line
-        ''' begins a new row in the source; while it is pending, only leaving that row ends it, and it
-        ''' is kept only when something was typed into it.
+        ''' begins a new row in the source; while it is pending, only leaving that row ends it (Mono's
+        ''' grid also leaves it when a click in it ends a cell's edit), and it is kept only when
+        ''' something was typed into it.
         ''' </summary>
         Private Sub Grid_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.RowLeave
             If Grid.DataSource IsNot Nothing Then
@@ -374,8 +431,16 @@ Namespace Telerik.WinControls.UI
                 Dim added As DataRowView = TryCast(If(source.Count > 0, source.Current, Nothing), DataRowView)
                 If added Is Nothing OrElse Not added.IsNew Then
                     source.EndCurrentEdit()
-                ElseIf e.RowIndex = source.Position Then
-                    If added.Row.ItemArray.All(Function(v) IsDBNull(v)) Then source.CancelCurrentEdit() Else source.EndCurrentEdit()
+                ElseIf e.RowIndex = source.Position AndAlso e.RowIndex <> Grid.Clicked Then
+                    If added.Row.ItemArray.All(Function(v) IsDBNull(v)) Then
+                        source.CancelCurrentEdit()
+                    Else
+                        source.EndCurrentEdit()
+                        ' Mono's grid shows the row written once more, at the end: that row goes.
+                        Do While Grid.Rows.Count > source.Count + 1
+                            Grid.Rows.RemoveAt(source.Count)
+                        Loop
+                    End If
                 End If
             End If
             RaiseEvent RowValidated(Me, New RowValidatedEventArgs())

@@ -31,9 +31,9 @@ Public Class MainWindowTests
         Return DirectCast(main.RadGridView1.GetType().GetProperty("Grid", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(main.RadGridView1), DataGridView)
     End Function
 
-    ''' <summary>A click on a row's name, as the mouse gives it.</summary>
-    Private Shared Sub Clicar(ByVal g As DataGridView, ByVal row As Integer)
-        Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns("nome").Index, row, False)
+    ''' <summary>A click on a row's cell, its name unless another column is given, as the mouse gives it.</summary>
+    Private Shared Sub Clicar(ByVal g As DataGridView, ByVal row As Integer, Optional ByVal coluna As String = "nome")
+        Dim r As Drawing.Rectangle = g.GetCellDisplayRectangle(g.Columns(coluna).Index, row, False)
         Dim p As Drawing.Point = g.PointToScreen(New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2))
         Xdo(String.Format("mousemove {0} {1} click 1", p.X, p.Y))
     End Sub
@@ -65,13 +65,19 @@ Public Class MainWindowTests
                 main.ComboBox1.SelectedIndex = 1
                 Dim g As DataGridView = Grelha(main)
                 seen.Add(String.Join(",", main.RadGridView1.Columns.Select(Function(c) c.HeaderText)) & " " & main.RadGridView1.RowCount)
+                ' The last row ticked, then the new-row line visited, adds none.
+                Clicar(g, 1, "Select")
+                Clicar(g, g.NewRowIndex)
+                Clicar(g, 0)
                 g.CurrentCell = g.Rows(0).Cells("nome")
                 main.RadGridView1.Rows(0).Cells("nome").Value = "Ana Maria"
                 g.CurrentCell = g.Rows(1).Cells("nome")
-                ' A name typed on the new-row line adds a row; the line visited, or reached with Enter
-                ' after an edit, adds none.
+                ' A name and a number typed on the new-row line add one row; the line visited, or reached
+                ' with Enter after an edit, adds none.
                 Clicar(g, g.NewRowIndex)
                 Xdo("type Ze")
+                Clicar(g, g.NewRowIndex, "telemovel")
+                Xdo("type 7")
                 Clicar(g, 0)
                 Clicar(g, g.NewRowIndex)
                 Clicar(g, 0)
@@ -80,9 +86,9 @@ Public Class MainWindowTests
                 Clicar(g, 0)
             End Sub)), "1")
         Assert.Equal("All,id,nome,telemovel 2", seen(0))
-        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT group_concat(nome, ',') FROM contactos", c)
+        Using c As New Odbc.OdbcConnection(db), cmd As New Odbc.OdbcCommand("SELECT group_concat(ifnull(nome, '-') || ':' || ifnull(telemovel, '-'), ',') FROM contactos", c)
             c.Open()
-            Assert.Equal("Ana Maria,Rita,Ze", cmd.ExecuteScalar())
+            Assert.Equal("Ana Maria:912345678,Rita:12345,Ze:7", cmd.ExecuteScalar())
         End Using
     End Sub
 
