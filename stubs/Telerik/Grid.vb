@@ -266,33 +266,37 @@ Namespace Telerik.WinControls.UI
         Inherits DataGridView
         Private depth As Integer
         Private toLine, begin, mouse As Boolean
-        ''' <summary>The row clicked, while the click is handled; otherwise -1.</summary>
-        Friend Clicked As Integer = -1
+        ''' <summary>The row clicked, or the row being edited that a move stays in, while that is handled; otherwise -1.</summary>
+        Friend Staying As Integer = -1
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
             mouse = True
-            Clicked = HitTest(e.X, e.Y).RowIndex
+            Staying = HitTest(e.X, e.Y).RowIndex
             Try
                 MyBase.OnMouseDown(e)
             Finally
                 mouse = False
-                Clicked = -1
+                Staying = -1
             End Try
         End Sub
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            Dim within As Boolean = depth = 0 AndAlso IsCurrentCellInEditMode AndAlso CurrentCell.RowIndex = rowIndex
             If depth = 0 Then
-                Dim line As Boolean = rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso (throughMouseClick OrElse Not mouse)
+                Dim line As Boolean = Not within AndAlso rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso (throughMouseClick OrElse Not mouse)
                 If line AndAlso rowIndex > 0 AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex AndAlso Not IsCurrentCellInEditMode Then
                     CurrentCell = Rows(rowIndex - 1).Cells(CurrentCell.ColumnIndex)
                 End If
                 toLine = line
                 begin = False
             End If
+            Dim stayed As Integer = Staying
+            If within Then Staying = rowIndex
             depth += 1
             Dim moved As Boolean
             Try
                 moved = MyBase.SetCurrentCellAddressCore(columnIndex, rowIndex, setAnchorCellAddress, validateCurrentCell, throughMouseClick)
             Finally
                 depth -= 1
+                Staying = stayed
             End Try
             If depth = 0 AndAlso begin Then
                 begin = False
@@ -422,7 +426,7 @@ Namespace Telerik.WinControls.UI
         ''' <summary>
         ''' A row left is written to its data source before RowValidated. Entering the new-row line
         ''' begins a new row in the source; while it is pending, only leaving that row ends it (Mono's
-        ''' grid also leaves it when a click in it ends a cell's edit), and it is kept only when
+        ''' grid also leaves it when a click or move in it ends a cell's edit), and it is kept only when
         ''' something was typed into it.
         ''' </summary>
         Private Sub Grid_RowLeave(sender As Object, e As DataGridViewCellEventArgs) Handles Grid.RowLeave
@@ -431,7 +435,7 @@ Namespace Telerik.WinControls.UI
                 Dim added As DataRowView = TryCast(If(source.Count > 0, source.Current, Nothing), DataRowView)
                 If added Is Nothing OrElse Not added.IsNew Then
                     source.EndCurrentEdit()
-                ElseIf e.RowIndex = source.Position AndAlso e.RowIndex <> Grid.Clicked Then
+                ElseIf e.RowIndex = source.Position AndAlso e.RowIndex <> Grid.Staying Then
                     If added.Row.ItemArray.All(Function(v) IsDBNull(v)) Then
                         source.CancelCurrentEdit()
                     Else
