@@ -282,9 +282,7 @@ Namespace Telerik.WinControls.UI
             Dim within As Boolean = depth = 0 AndAlso IsCurrentCellInEditMode AndAlso CurrentCell.RowIndex = rowIndex
             If depth = 0 Then
                 Dim line As Boolean = Not within AndAlso rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso (throughMouseClick OrElse Not mouse)
-                If line AndAlso rowIndex > 0 AndAlso CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = rowIndex AndAlso Not IsCurrentCellInEditMode Then
-                    CurrentCell = Rows(rowIndex - 1).Cells(CurrentCell.ColumnIndex)
-                End If
+                If line AndAlso rowIndex > 0 Then LeaveLine()
                 toLine = line
                 begin = False
             End If
@@ -300,15 +298,19 @@ Namespace Telerik.WinControls.UI
             End Try
             If depth = 0 AndAlso begin Then
                 begin = False
-                If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
-                    CurrentCell = If(NewRowIndex > 0, Rows(NewRowIndex - 1).Cells(CurrentCell.ColumnIndex), Nothing)
-                End If
+                LeaveLine()
                 MyBase.OnUserAddedRow(New DataGridViewRowEventArgs(Rows(NewRowIndex)))
             End If
             Return moved
         End Function
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
             begin = toLine
+        End Sub
+        ''' <summary>Moves the current cell off the new-row line to the row above, in the same column; in an empty grid, to none.</summary>
+        Private Sub LeaveLine()
+            If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
+                CurrentCell = If(NewRowIndex > 0, Rows(NewRowIndex - 1).Cells(CurrentCell.ColumnIndex), Nothing)
+            End If
         End Sub
     End Class
 
