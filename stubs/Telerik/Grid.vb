@@ -259,13 +259,17 @@ Namespace Telerik.WinControls.UI
     ''' also when ending or cancelling the new row's edit moves it there on the way to another cell; it takes
     ''' the line away with the current cell still on it, which cancels the row being begun and begins it
     ''' twice, writing the first, empty; and a move within an untouched new row cancels the row under the
-    ''' cell moved to. Here a row is begun only when the line was where the current cell was sent, once that
-    ''' move is over, with the current cell off the line, which it also leaves before a move within the line.
+    ''' cell moved to. In an empty grid it throws when it cancels the only row, and it begins the row in the
+    ''' first column whatever cell was sent to. Here a row is begun only when the line was where the current cell
+    ''' was sent, once that move is over, with the current cell off the line, which it also leaves before a
+    ''' move within the line; the row is begun in the column sent to.
     ''' </summary>
     Friend Class NewRowGrid
         Inherits DataGridView
         Private depth As Integer
         Private toLine, begin, mouse As Boolean
+        ''' <summary>The column sent to while a row is begun on the new-row line; otherwise -1.</summary>
+        Private sentColumn As Integer = -1
         ''' <summary>The row clicked, or the row being edited that a move stays in, while that is handled; otherwise -1.</summary>
         Friend Staying As Integer = -1
         Protected Overrides Sub OnMouseDown(e As MouseEventArgs)
@@ -279,10 +283,11 @@ Namespace Telerik.WinControls.UI
             End Try
         End Sub
         Protected Overrides Function SetCurrentCellAddressCore(columnIndex As Integer, rowIndex As Integer, setAnchorCellAddress As Boolean, validateCurrentCell As Boolean, throughMouseClick As Boolean) As Boolean
+            If sentColumn >= 0 AndAlso rowIndex >= 0 Then columnIndex = sentColumn
             Dim within As Boolean = depth = 0 AndAlso IsCurrentCellInEditMode AndAlso CurrentCell.RowIndex = rowIndex
             If depth = 0 Then
                 Dim line As Boolean = Not within AndAlso rowIndex >= 0 AndAlso rowIndex = NewRowIndex AndAlso (throughMouseClick OrElse Not mouse)
-                If line AndAlso rowIndex > 0 Then LeaveLine()
+                If line Then LeaveLine()
                 toLine = line
                 begin = False
             End If
@@ -298,17 +303,26 @@ Namespace Telerik.WinControls.UI
             End Try
             If depth = 0 AndAlso begin Then
                 begin = False
+                sentColumn = CurrentCell.ColumnIndex
                 LeaveLine()
-                MyBase.OnUserAddedRow(New DataGridViewRowEventArgs(Rows(NewRowIndex)))
+                Try
+                    MyBase.OnUserAddedRow(New DataGridViewRowEventArgs(Rows(NewRowIndex)))
+                Finally
+                    sentColumn = -1
+                End Try
             End If
             Return moved
         End Function
         Protected Overrides Sub OnUserAddedRow(e As DataGridViewRowEventArgs)
             begin = toLine
         End Sub
-        ''' <summary>Moves the current cell off the new-row line to the row above, in the same column; in an empty grid, to none.</summary>
+        ''' <summary>
+        ''' Moves the current cell off the new-row line to the row above, in the same column; in an empty grid
+        ''' to none, with the row begun there cancelled first in its source.
+        ''' </summary>
         Private Sub LeaveLine()
             If CurrentCell IsNot Nothing AndAlso CurrentCell.RowIndex = NewRowIndex Then
+                If NewRowIndex = 0 Then BindingContext(DataSource, DataMember).CancelCurrentEdit()
                 CurrentCell = If(NewRowIndex > 0, Rows(NewRowIndex - 1).Cells(CurrentCell.ColumnIndex), Nothing)
             End If
         End Sub
