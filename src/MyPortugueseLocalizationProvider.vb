@@ -96,7 +96,7 @@ Public Class MyPortugueseLocalizationProvider
 			Case "is less than or equal to [Value1]"
 				Return "Menor ou Igual que"
 
-			Case "is not between [Value1] and [Value1]"
+			Case "is not between [Value1] and [Value2]"
 				Return "Não está entre"
 
 			Case "is not equal to [Value1]"
@@ -226,7 +226,7 @@ Public Class MyPortugueseLocalizationProvider
 				Return "Maior que"
 
 			Case "FilterFunctionGreaterThanOrEqualTo"
-				Return "Maior oui Igual que"
+				Return "Maior ou Igual que"
 
 			Case "FilterFunctionIsEmpty"
 				Return "É Vazio"

@@ -44,11 +44,12 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     ''' <summary>
-    ''' The button caption becomes tipoBaseDados, and RadWizard1_Next uses it to choose the next
-    ''' page.
+    ''' The caption of the button that is ticked becomes tipoBaseDados, and RadWizard1_Next uses it
+    ''' to choose the next page. The button that a new choice clears raises this too, and is passed by.
     ''' </summary>
     Private Sub RadRadioButton1_ToggleStateChanged(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles RadRadioButton8.ToggleStateChanged, RadRadioButton7.ToggleStateChanged, RadRadioButton5.ToggleStateChanged, RadRadioButton4.ToggleStateChanged, RadRadioButton6.ToggleStateChanged, RadRadioButton3.ToggleStateChanged, RadRadioButton2.ToggleStateChanged, RadRadioButton1.ToggleStateChanged
         Dim ast = DirectCast(sender, RadRadioButton)
+        If Not ast.IsChecked Then Exit Sub
         tipoBaseDados = ast.Text
         Select Case tipoBaseDados
             Case "SQL Server"
@@ -301,9 +302,11 @@ Partial Public Class RadFormCriarConn
     ''' <summary>
     ''' SQL Server authentication shows the user and password boxes and moves RadGroupBox6 down to
     ''' 285 to make room. The database list is cleared so that names listed under the other
-    ''' authentication mode are not kept.
+    ''' authentication mode are not kept. Clearing the button, when Windows authentication is chosen,
+    ''' does nothing here.
     ''' </summary>
     Private Sub RadRadioButton10_ToggleStateChanged(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles RadRadioButton10.ToggleStateChanged
+        If Not RadRadioButton10.IsChecked Then Exit Sub
         RadGroupBox4.Visible = True
         RadGroupBox5.Visible = True
         RadGroupBox6.Location = New Point(12, 285)
@@ -312,9 +315,11 @@ Partial Public Class RadFormCriarConn
 
     ''' <summary>
     ''' Windows authentication hides the credential boxes, moves RadGroupBox6 back to 139 and
-    ''' refills the database list.
+    ''' refills the database list. Clearing the button, when SQL Server authentication is chosen,
+    ''' does nothing here.
     ''' </summary>
     Private Sub RadRadioButton9_ToggleStateChanged(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles RadRadioButton9.ToggleStateChanged
+        If Not RadRadioButton9.IsChecked Then Exit Sub
         RadGroupBox4.Visible = False
         RadGroupBox5.Visible = False
         RadGroupBox6.Location = New Point(12, 139)

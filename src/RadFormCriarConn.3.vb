@@ -65,9 +65,9 @@ Partial Public Class RadFormCriarConn
 
     Private Sub GetDataBasesSqlServer()
         Try
-            ' Any failure, including no selected server, leaves the list as it is and shows no
-            ' message.
-            If RadRadioButton9.IsChecked And RadDropDownList2.SelectedItem.ToString.Length > 0 Then
+            ' Any failure leaves the list as it is and shows no message. The server may be typed
+            ' rather than picked from the list.
+            If RadRadioButton9.IsChecked And RadDropDownList2.Text.Length > 0 Then
 
                 SqlCon = New SqlConnection(String.Format("server={0};Trusted_Connection=Yes", RadDropDownList2.Text))
             Else
@@ -88,6 +88,9 @@ Partial Public Class RadFormCriarConn
             SqlCon.Close()
         Catch ex As Exception
 
+        Finally
+            ' Closing the connection closes its reader too, when reading failed.
+            If SqlCon IsNot Nothing Then SqlCon.Close()
         End Try
 
     End Sub
@@ -129,6 +132,8 @@ Partial Public Class RadFormCriarConn
         ' The enumerator can report the same instance more than once, so repeats are dropped
         ' before filling the list.
         instancias = removeDuplicates(instancias)
+        ' The list is made again at each opening, so no server is listed twice.
+        RadDropDownList2.Items.Clear()
         For Each s As String In instancias
             RadDropDownList2.Items.Add(s)
         Next
@@ -169,8 +174,9 @@ Partial Public Class RadFormCriarConn
     End Function
 
     Private Sub RadDropDownList3_SelectedIndexChanged(sender As System.Object, e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList3.SelectedIndexChanged
-        ' Stored without brackets and used verbatim after FROM.
-        choosenTable = String.Format("{0}", RadDropDownList3.Text)
+        ' Closing brackets are doubled and the name bracketed, so a name with a space stays one
+        ' identifier after FROM.
+        choosenTable = String.Format("[{0}]", RadDropDownList3.Text.Replace("]", "]]"))
 
         ' Single quotes are doubled so a name like O'Brien stays inside the literal as 'O''Brien'.
         Dim dt As DataTable = GetData(strConn, String.Format("SELECT name FROM syscolumns WHERE id in (SELECT id  FROM sysobjects WHERE type = 'U' and name='{0}') order by name", RadDropDownList3.Text.Replace("'", "''")))

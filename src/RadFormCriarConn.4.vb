@@ -118,11 +118,12 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadDropDownList9_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList9.SelectedIndexChanged
-        ' Records the chosen sheet as the table to use.
-        choosenTable = String.Format("{0}", RadDropDownList9.Text)
+        ' Records the chosen sheet as the table to use, bracketed as on the Excel page, so a name
+        ' with a space or a special character stays one identifier.
+        choosenTable = String.Format("[{0}]", RadDropDownList9.Text.Replace("]", "]]"))
 
         ' Loads every row of the chosen sheet into the grid from which columns are ticked.
-        Dim dt2 As DataTable = GetData(strConn, String.Format("SELECT * FROM {0}", RadDropDownList9.Text))
+        Dim dt2 As DataTable = GetData(strConn, String.Format("SELECT * FROM {0}", choosenTable))
         call PreencherGrid(RadGridView3, dt2)
     End Sub
 
@@ -158,10 +159,10 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadGridView3_CellValueChanged(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView3.CellValueChanged
-        RadGridView3.EndEdit()
         ' Only tick-box edits act here. An alias typed into cell 2 is read when the row is ticked
-        ' or when GetFields runs.
+        ' or when GetFields runs. The editor is read before EndEdit closes it.
         Dim editor1 As Telerik.WinControls.UI.RadCheckBoxEditor = TryCast(RadGridView3.ActiveEditor, Telerik.WinControls.UI.RadCheckBoxEditor)
+        RadGridView3.EndEdit()
         If editor1 IsNot Nothing Then
             Dim isChecked1 As Boolean = Convert.ToBoolean(editor1.Value)
             If isChecked1 = True Then
@@ -253,7 +254,8 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadDropDownList12_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList12.SelectedIndexChanged
-        choosenTable = String.Format("{0}", RadDropDownList12.Text)
+        ' Bracketed, as in the query below, since the file name holds a dot.
+        choosenTable = String.Format("[{0}]", RadDropDownList12.Text)
         ' The text driver reads schema.ini from the CSV folder to learn how each file is split.
         ' The old file is deleted first so that a comma choice, which writes no new file, does not
         ' inherit a previous separator.

@@ -6,9 +6,8 @@ Public Class TagClass
 
 
     ''' <summary>
-    ''' ds is read in both branches, so it must not be Nothing even when UseDataSet is False. With
-    ''' UseDataSet True, indexTable must be a valid row of ds. The result is the text with every
-    ''' known tag replaced.
+    ''' With UseDataSet True, ds must be given and indexTable must be a valid row of ds. Without a
+    ''' grid only the fixed tags are replaced. The result is the text with every known tag replaced.
     ''' </summary>
     Public Shared Function ReplaceTag(ByVal TextToReplace As String, Optional ByVal BaseDados As Boolean = False, Optional ByVal indexTable As Integer = 0, Optional ByVal ds As Telerik.WinControls.UI.RadGridView = Nothing, Optional ByVal UseDataSet As Boolean = False)
 
@@ -46,7 +45,7 @@ Public Class TagClass
 
             Next
 
-        Else
+        ElseIf ds IsNot Nothing Then
 
 
             ''Colunas
@@ -83,16 +82,15 @@ Public Class TagClass
         TextToReplace = TextToReplace.Replace("[ANO]", DateTime.Now.ToString("yyyy"))
         ' The closing bracket is part of each tag, so [ANO-1] never matches inside
         ' [ANO-1-MES-DIA], and the order of these lines does not matter. The output follows the
-        ' format string, not the word order of the tag: this one yields dd-MM-yyyy, while
-        ' [DIA-MES-ANO-1] yields yyyy-MM-dd.
+        ' word order of the tag: this one yields yyyy-MM-dd, while [DIA-MES-ANO-1] yields dd-MM-yyyy.
         TextToReplace = TextToReplace.Replace("[ANO-1]", DateTime.Now.AddYears(-1).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-1-MES-DIA]", DateTime.Now.AddYears(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-1-MES-DIA]", DateTime.Now.AddYears(-1).ToString("yyyy-MM-dd"))
 
         TextToReplace = TextToReplace.Replace("[ANO-2]", DateTime.Now.AddYears(-2).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-2-MES-DIA]", DateTime.Now.AddYears(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-2-MES-DIA]", DateTime.Now.AddYears(-2).ToString("yyyy-MM-dd"))
 
         TextToReplace = TextToReplace.Replace("[ANO-3]", DateTime.Now.AddYears(-3).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-3-MES-DIA]", DateTime.Now.AddYears(-3).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-3-MES-DIA]", DateTime.Now.AddYears(-3).ToString("yyyy-MM-dd"))
 
 
         ' códigos mes
@@ -100,13 +98,13 @@ Public Class TagClass
         TextToReplace = TextToReplace.Replace("[ANO-MES-1]", DateTime.Now.AddMonths(-1).ToString("yyyy-MM"))
         ' AddMonths keeps the day where it can and clamps it otherwise. On 31 May, one month back
         ' gives 30 April. On 31 March of a leap year it gives 29 February.
-        TextToReplace = TextToReplace.Replace("[ANO-MES-1-DIA]", DateTime.Now.AddMonths(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-1-DIA]", DateTime.Now.AddMonths(-1).ToString("yyyy-MM-dd"))
 
         TextToReplace = TextToReplace.Replace("[ANO-MES-2]", DateTime.Now.AddMonths(-2).ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-2-DIA]", DateTime.Now.AddMonths(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-2-DIA]", DateTime.Now.AddMonths(-2).ToString("yyyy-MM-dd"))
 
         TextToReplace = TextToReplace.Replace("[ANO-MES-3]", DateTime.Now.AddMonths(-3).ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-3-DIA]", DateTime.Now.AddMonths(-3).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-3-DIA]", DateTime.Now.AddMonths(-3).ToString("yyyy-MM-dd"))
 
 
         ' códigos dia
@@ -133,18 +131,18 @@ Public Class TagClass
         TextToReplace = TextToReplace.Replace("[DIA-3]", DateTime.Now.AddDays(-3).ToString("dd"))
         TextToReplace = TextToReplace.Replace("[DIA-3-MES-ANO]", DateTime.Now.AddDays(-3).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[DIA-MES-1-ANO]", DateTime.Now.AddMonths(-1).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-2-ANO]", DateTime.Now.AddMonths(-2).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-3-ANO]", DateTime.Now.AddMonths(-3).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-1-ANO]", DateTime.Now.AddMonths(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-2-ANO]", DateTime.Now.AddMonths(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-3-ANO]", DateTime.Now.AddMonths(-3).ToString("dd-MM-yyyy"))
 
         ' AddYears on 29 February gives 28 February of the earlier year.
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-1]", DateTime.Now.AddYears(-1).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-2]", DateTime.Now.AddYears(-2).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-3]", DateTime.Now.AddYears(-3).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-1]", DateTime.Now.AddYears(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-2]", DateTime.Now.AddYears(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-3]", DateTime.Now.AddYears(-3).ToString("dd-MM-yyyy"))
 
 
-        ' hh is the 12-hour clock with no AM/PM marker, so 15:04:05 becomes 03:04:05.
-        TextToReplace = TextToReplace.Replace("[HORA]", DateTime.Now.ToString("hh:mm:ss"))
+        ' HH is the 24-hour clock, so 15:04:05 stays 15:04:05.
+        TextToReplace = TextToReplace.Replace("[HORA]", DateTime.Now.ToString("HH:mm:ss"))
         TextToReplace = TextToReplace.Replace("[MES]", DateTime.Now.ToString("MM"))
 
 

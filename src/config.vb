@@ -33,14 +33,14 @@ Public Class config
             Try
                 line = FileClass.ReadConfigFile(userPathConfig & fiFile.Name)
                 If line <> Nothing Then
-                    ' The profile name is the text before the first dot, so "a.b.cfg" gives "a".
+                    ' The profile name is the file name without .cfg, so "a.b.cfg" gives "a.b".
                     Dim limpExt() As String = fiFile.Name.Split(New String() {"."}, StringSplitOptions.RemoveEmptyEntries)
                     ' The file holds connection[SEPARADOR]query[SEPARADOR]0, as the save handler
                     ' writes it. The last field is not read. A file with no separator fails on
                     ' txtLine(1), and the empty Catch skips it.
                     Dim txtLine() As String = line.Split(New String() {"[SEPARADOR]"}, StringSplitOptions.None)
                     If limpExt.Length > 1 Then
-                        Me.lDB.Add(New ClassConnection(limpExt(0), txtLine(0), txtLine(1), False))
+                        Me.lDB.Add(New ClassConnection(IO.Path.GetFileNameWithoutExtension(fiFile.Name), txtLine(0), txtLine(1), False))
                     End If
                     ' The list is rebuilt after each file, so the last pass shows every profile
                     ' loaded.
@@ -160,6 +160,8 @@ Public Class config
                 Return CStr(sk1.GetValue(KeyName.ToUpper()))
             Catch e As Exception
                 Return Nothing
+            Finally
+                sk1.Close()
             End Try
         End If
 
@@ -218,12 +220,9 @@ Public Class config
         If temD IsNot Nothing AndAlso (temD.Nome <> "") Then
             If (MsgBox("Deseja apagar?", MsgBoxStyle.YesNo, "Aviso...") = MsgBoxResult.Yes) Then
                 Try
-                    Try
-                        ' Delete errors are ignored. The reload below reads the disk, so a file
-                        ' that was not deleted shows again.
-                        Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(userPathConfig & nomeDB & ".cfg")
-                    Catch
-                    End Try
+                    ' A file that can't be deleted is reported as an error below, and the reload
+                    ' after it shows the profile again.
+                    Microsoft.VisualBasic.FileIO.FileSystem.DeleteFile(userPathConfig & nomeDB & ".cfg")
 
                     Call cleanFields()
                     MsgBox("Configuração base de dados apagada com sucesso!", MsgBoxStyle.Information, "Sucesso!")

@@ -96,7 +96,7 @@ Partial Public Class form_principal
         tb_mensagem.MaxLength = totalChar
 
         versionActual = My.Application.Info.Version.ToString
-        Me.versionActual = String.Format("{0}.{1}.{2}.{3}", ReplaceOnStr(versionActual, ".", "")(0), RightEX("0000" & ReplaceOnStr(versionActual, ".", "")(1), 2), RightEX("0000" & ReplaceOnStr(versionActual, ".", "")(2), 2), RightEX("0000" & ReplaceOnStr(versionActual, ".", "")(3), 4))
+        Me.versionActual = String.Format("{0}.{1}.{2}.{3}", versionActual.Split("."c)(0), RightEX("0000" & versionActual.Split("."c)(1), 2), RightEX("0000" & versionActual.Split("."c)(2), 2), RightEX("0000" & versionActual.Split("."c)(3), 4))
         Me.Text = String.Format("VALREVO ({0})", versionActual)
 
         ' These are relative paths, resolved against the current directory, as is appPathConfig.
@@ -875,7 +875,9 @@ Partial Public Class form_principal
                 tb_mensagem.Text = tb_mensagem.Text.Insert([aS], " " & Me.ComboBox9.Text & " ")
             End If
 
-            selectTbPosition = Me.tb_mensagem.SelectionStart
+            ' Setting Text moves the caret to the start, so the position kept is the one just after
+            ' the tag, where the next tag goes.
+            selectTbPosition = Me.tb_mensagem.Text.IndexOf(Me.ComboBox9.Text & " ", [aS]) + Me.ComboBox9.Text.Length + 1
 
         Else
             MsgBox("Tem de seleccionar primeiro uma TAG.", MsgBoxStyle.Critical, "Aviso")
@@ -975,7 +977,7 @@ Partial Public Class form_principal
     End Sub
 
     ''' <summary>
-    ''' Each .cfg file becomes one entry. Its name is the file name up to the first dot, and its
+    ''' Each .cfg file becomes one entry. Its name is the file name without .cfg, and its
     ''' content is split on "[SEPARADOR]". Field 2 is the editable flag: "0" or missing means
     ''' read-only, anything else means editable. Empty or unreadable files are skipped without a
     ''' message.
@@ -1013,7 +1015,7 @@ Partial Public Class form_principal
                             editavel = False
                         End Try
 
-                        Me.lDB.Add(New ClassConnection(LineString(0), LineArray(0), LineArray(1), editavel))
+                        Me.lDB.Add(New ClassConnection(IO.Path.GetFileNameWithoutExtension(fi.Name), LineArray(0), LineArray(1), editavel))
                     End If
 
                     ' The list is rebuilt after every file, so after the loop it shows every entry
@@ -1036,7 +1038,7 @@ Partial Public Class form_principal
     End Sub
 
     ''' <summary>
-    ''' Each .sms file yields one saved message, named by the text before its first dot and holding
+    ''' Each .sms file yields one saved message, named by the file name without .sms and holding
     ''' the whole file content. Empty and unreadable files are skipped.
     ''' </summary>
     Private Sub LoadSavedSms()
@@ -1057,7 +1059,7 @@ Partial Public Class form_principal
                     Dim c As String() = New String(0) {"."}
                     Dim LineString = fi.Name.Split(c, StringSplitOptions.RemoveEmptyEntries)
                     If LineString.Length > 1 Then
-                        Me.lSM.Add(New SaveSms(LineString(0), ax))
+                        Me.lSM.Add(New SaveSms(IO.Path.GetFileNameWithoutExtension(fi.Name), ax))
                     End If
 
 

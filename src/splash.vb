@@ -66,7 +66,7 @@ Public Class splash
         Dim newVersionNumberINT As Integer = Integer.Parse(newVersionNumber)
 
         Dim oldVersionNumber As String = My.Application.Info.Version.ToString
-        oldVersionNumber = String.Format("{0}.{1}.{2}.{3}", ReplaceOnStr(oldVersionNumber, ".", "")(0), RightEX("0000" & ReplaceOnStr(oldVersionNumber, ".", "")(1), 2), RightEX("0000" & ReplaceOnStr(oldVersionNumber, ".", "")(2), 2), RightEX("0000" & ReplaceOnStr(oldVersionNumber, ".", "")(3), 4))
+        oldVersionNumber = String.Format("{0}.{1}.{2}.{3}", oldVersionNumber.Split("."c)(0), RightEX("0000" & oldVersionNumber.Split("."c)(1), 2), RightEX("0000" & oldVersionNumber.Split("."c)(2), 2), RightEX("0000" & oldVersionNumber.Split("."c)(3), 4))
         Dim oldVersionNumberNumber As String = ReplaceOnStr(oldVersionNumber, ".", "")
         Dim oldVersionNumberINT As Integer = Integer.Parse(oldVersionNumberNumber)
 

@@ -21,6 +21,8 @@ Public Class ConfigTests
     Public Sub ConfigListsEditsTestsAndDeletesAProfile()
         Dim conn As String = NewContactsDatabase()
         Dim dir As String = ProfilesFolder(conn)
+        ' A name that holds a dot is listed, saved and deleted whole.
+        IO.File.Move(dir & "Clientes.cfg", dir & "Clientes 2.0.cfg")
         Dim typed As Action(Of Form) = Sub(d)
                                            d.Controls.OfType(Of TextBox).Single().Text = "Driver=SQLite3;Database=outra.db"
                                            DirectCast(d.AcceptButton, Button).PerformClick()
@@ -38,7 +40,7 @@ Public Class ConfigTests
                    f.GravarAlteraçõesToolStripMenuItem.PerformClick()
                    f.querry.Text = Query & " WHERE id = 1"
                    f.GravarAlteraçõesToolStripMenuItem.PerformClick()
-                   saved = IO.File.ReadAllText(dir & "Clientes.cfg")
+                   saved = IO.File.ReadAllText(dir & "Clientes 2.0.cfg")
                    f.cb_BaseDados.SelectedIndex = 1
                    f.AssistenteConfiguraçãoToolStripMenuItem.PerformClick()
                    afterOk = f.connection.Text
@@ -47,17 +49,17 @@ Public Class ConfigTests
                    f.ApagarToolStripMenuItem.PerformClick()
                    afterDelete = Profiles(f)
                End Sub)
-        Assert.Equal({"", "Clientes"}, listed)
+        Assert.Equal({"", "Clientes 2.0"}, listed)
         Assert.Equal(2, rows)
         Assert.Equal({"Erro: O Nome da Base Dados, a Conecção e a Query são de preenchimento obrigatório!",
-                      "Sucesso!: As configurações da Base de Dados Clientes foram guardadas com sucesso!",
+                      "Sucesso!: As configurações da Base de Dados Clientes 2.0 foram guardadas com sucesso!",
                       "Propriedades da ligação de dados: ", "Propriedades da ligação de dados: ",
                       "Aviso...: Deseja apagar?", "Sucesso!: Configuração base de dados apagada com sucesso!"}, ui.Shown)
         Assert.Equal(conn & "[SEPARADOR]" & Query & " WHERE id = 1[SEPARADOR]0", saved)
         Assert.Equal("Driver=SQLite3;Database=outra.db", afterOk)
         Assert.Equal(afterOk, afterCancel)
         Assert.Equal({""}, afterDelete)
-        Assert.False(IO.File.Exists(dir & "Clientes.cfg"))
+        Assert.False(IO.File.Exists(dir & "Clientes 2.0.cfg"))
     End Sub
 
     Private Shared Sub Press(ByVal w As RadFormCriarConn, ByVal text As String)

@@ -138,6 +138,8 @@ Public Class MainWindowTests
                 Chamar(main.tb_mensagem, "OnMouseClick", New MouseEventArgs(MouseButtons.Left, 1, 1, 1, 0))
                 main.ComboBox9.Text = "[DIA]"
                 main.Button7.PerformClick()
+                ' A second tag, with no click in between, goes in after the first.
+                main.Button7.PerformClick()
                 seen.Add(main.tb_mensagem.Text)
                 ' After typing, the tag goes in at the caret too.
                 For Each texto As String In {"Ola ", "O"}
@@ -149,7 +151,7 @@ Public Class MainWindowTests
             End Sub))
         Login(ui)
         Assert.Equal("Aviso: Tem de seleccionar primeiro uma TAG.", ui.Shown.Last())
-        Assert.Equal({"Ola [DIA]  mundo", "Ola [DIA] ", "O [DIA] "}, seen)
+        Assert.Equal({"Ola [DIA] [DIA]  mundo", "Ola [DIA] ", "O [DIA] "}, seen)
     End Sub
 
     <Fact>
@@ -169,9 +171,9 @@ Public Class MainWindowTests
                 seen.AddRange({Itens(main.ToolStripComboBox1), main.tb_mensagem.Text})
                 main.ToolStripMenuItem2.PerformClick()
                 seen.Add(Itens(main.ToolStripComboBox1))
-            End Sub), nome("Aviso"), nome("Aviso"), DialogResult.No, DialogResult.Yes, nome("Outra"), nome("Aviso"), DialogResult.Yes, DialogResult.Yes)
+            End Sub), nome("Aviso"), nome("Aviso"), DialogResult.No, DialogResult.Yes, nome("Outra 2.0"), nome("Aviso"), DialogResult.Yes, DialogResult.Yes)
         Login(ui)
-        Assert.Equal({",Aviso,Ola,Outra", "Tres", ",Ola,Outra"}, seen)
+        Assert.Equal({",Aviso,Ola,Outra 2.0", "Tres", ",Ola,Outra 2.0"}, seen)
         Assert.Equal({"Aviso: Já existe uma Sms guardada com o mesmo nome! Deseja substituir?", "Aviso: Deseja atribuir novo nome?"}, ui.Shown.Skip(3).Take(2))
     End Sub
     <Fact>

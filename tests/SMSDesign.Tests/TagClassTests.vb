@@ -18,5 +18,8 @@ Public Class TagClassTests
             Assert.Equal("Ola Rui (12345), " & datas, SMS_Design.TagClass.ReplaceTag(texto, True, 1, grid, True))
             Assert.Equal("Ola  (), " & datas, SMS_Design.TagClass.ReplaceTag(texto, True, 1, grid, False))
         End Using
+        ' With no grid at all, and dates in the order that their tags name, the hour of a 24-hour clock last.
+        Assert.StartsWith(String.Join(" ", Date.Now.AddYears(-1).ToString("yyyy-MM-dd"), Date.Now.AddMonths(-1).ToString("yyyy-MM-dd"), Date.Now.AddMonths(-1).ToString("dd-MM-yyyy"), Date.Now.AddYears(-1).ToString("dd-MM-yyyy"), Date.Now.ToString("HH:")),
+                          SMS_Design.TagClass.ReplaceTag("[ANO-1-MES-DIA] [ANO-MES-1-DIA] [DIA-MES-1-ANO] [DIA-MES-ANO-1] [HORA]"))
     End Sub
 End Class
