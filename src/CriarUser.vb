@@ -81,10 +81,11 @@ Public Class CriarUser
 
     ''' <summary>
     ''' Nine digits, with the first eight weighted 9 down to 2. For example, 123456789 sums to 156,
-    ''' and 156 mod 11 = 2, so the check digit is 11 - 2 = 9. Anything but nine digits is not valid.
+    ''' and 156 mod 11 = 2, so the check digit is 11 - 2 = 9. Anything but nine digits 0 to 9 is not
+    ''' valid (# would also take the digits of other scripts, which Integer.Parse refuses).
     ''' </summary>
     Private Function isValidNIF(ByVal contrib As String) As Boolean
-        If Not contrib Like "#########" Then
+        If Not contrib Like "[0-9][0-9][0-9][0-9][0-9][0-9][0-9][0-9][0-9]" Then
             Return False
         End If
 

@@ -75,7 +75,8 @@ Public Class StartTests
                 c.tb_nome.Text = "Nova Conta"
                 c.tb_morada.Text = "Rua 1"
                 c.tb_email.Text = "nova@exemplo.pt"
-                For Each nif As String In {"123456780", "12345678A"}
+                ' The last one in full-width digits.
+                For Each nif As String In {"123456780", "12345678A", "１２３４５６７８９"}
                     c.tb_nif.Text = nif
                     c.tb_nif.Focus()
                     c.tb_user.Focus()
@@ -98,6 +99,7 @@ Public Class StartTests
                    Assert.Equal("a", login.tb_pwd.Text)
                End Sub)
         Assert.Equal({"Erro: Os campos marcados com (*) são de preenchimento obrigatório.",
+                      "NIF Inválido: O NIF (número de identificação fiscal - vulgar número de contribuinte) não é válido!",
                       "NIF Inválido: O NIF (número de identificação fiscal - vulgar número de contribuinte) não é válido!",
                       "NIF Inválido: O NIF (número de identificação fiscal - vulgar número de contribuinte) não é válido!",
                       "Erro: As passwords não são iguais.",
