@@ -85,11 +85,10 @@ Partial Public Class RadFormCriarConn
                 RadDropDownList1.Items.Add(SqlDR.GetString(0))
 
             End While
-            SqlCon.Close()
         Catch ex As Exception
 
         Finally
-            ' Closing the connection closes its reader too, when reading failed.
+            ' Closing the connection closes its reader too, also when reading failed.
             If SqlCon IsNot Nothing Then SqlCon.Close()
         End Try
 
