@@ -31,11 +31,11 @@ Partial Public Class RadFormCriarConn
     ''' A column tagged earlier keeps its tag until the next popup rebuilds the list.
     ''' </summary>
     Private Sub RadDropDownList5_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList5.SelectedIndexChanged
-        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList5.Text.ToString)) Then
-            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList5.Text.ToString))
-            selectFields.Add(New ClassColumnName(RadDropDownList5.Text.ToString, "telemovel"))
+        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList5.Text)) Then
+            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList5.Text))
+            selectFields.Add(New ClassColumnName(RadDropDownList5.Text, "telemovel"))
         Else
-            selectFields.Add(New ClassColumnName(RadDropDownList5.Text.ToString, "telemovel"))
+            selectFields.Add(New ClassColumnName(RadDropDownList5.Text, "telemovel"))
         End If
     End Sub
 
@@ -50,10 +50,10 @@ Partial Public Class RadFormCriarConn
             End If
             ' The file is opened only to find out whether it needs a password. Other OLE DB errors
             ' are swallowed here, and the test button reports them.
-            Using sqlConnection1 As New OleDb.OleDbConnection(connection)
+            Using conn As New OleDb.OleDbConnection(connection)
                 Try
-                    sqlConnection1.Open()
-                    sqlConnection1.Close()
+                    conn.Open()
+                    conn.Close()
                 Catch ex As OleDbException
 
                     ' The code treats this error code as a password-required failure. Ticking the
@@ -76,9 +76,9 @@ Partial Public Class RadFormCriarConn
                 connection = String.Format("{0};Jet OLEDB:Database Password={1};", connection, RadTextBox10.Text)
             End If
             Try
-                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                    sqlConnection1.Open()
-                    sqlConnection1.Close()
+                Using conn As New OleDb.OleDbConnection(connection)
+                    conn.Open()
+                    conn.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException
@@ -104,11 +104,11 @@ Partial Public Class RadFormCriarConn
 
     Private Sub RadDropDownList9_PopupOpening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RadDropDownList9.PopupOpening
         Try
-            Dim dt As New List(Of String)
+            Dim sheets As List(Of String)
             Me.RadDropDownList9.Items.Clear()
             ' Any failure while reading sheet names leaves the list empty without a message.
-            dt = GetExcelSheetNames(strConn)
-            For Each item As String In dt
+            sheets = GetExcelSheetNames(strConn)
+            For Each item As String In sheets
                 Me.RadDropDownList9.Items.Add(item)
             Next
         Catch
@@ -123,8 +123,8 @@ Partial Public Class RadFormCriarConn
         choosenTable = String.Format("[{0}]", RadDropDownList9.Text.Replace("]", "]]"))
 
         ' Loads every row of the chosen sheet into the grid from which columns are ticked.
-        Dim dt2 As DataTable = GetData(strConn, String.Format("SELECT * FROM {0}", choosenTable))
-        call PreencherGrid(RadGridView3, dt2)
+        Dim dt As DataTable = GetData(strConn, String.Format("SELECT * FROM {0}", choosenTable))
+        Call PreencherGrid(RadGridView3, dt)
     End Sub
 
     Private Sub RadDropDownList8_PopupOpening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RadDropDownList8.PopupOpening
@@ -145,11 +145,11 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadDropDownList8_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList8.SelectedIndexChanged
-        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList8.Text.ToString)) Then
-            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList8.Text.ToString))
-            selectFields.Add(New ClassColumnName(RadDropDownList8.Text.ToString, "telemovel"))
+        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList8.Text)) Then
+            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList8.Text))
+            selectFields.Add(New ClassColumnName(RadDropDownList8.Text, "telemovel"))
         Else
-            selectFields.Add(New ClassColumnName(RadDropDownList8.Text.ToString, "telemovel"))
+            selectFields.Add(New ClassColumnName(RadDropDownList8.Text, "telemovel"))
         End If
 
     End Sub
@@ -161,11 +161,11 @@ Partial Public Class RadFormCriarConn
     Private Sub RadGridView3_CellValueChanged(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView3.CellValueChanged
         ' Only tick-box edits act here. An alias typed into cell 2 is read when the row is ticked
         ' or when GetFields runs. The editor is read before EndEdit closes it.
-        Dim editor1 As Telerik.WinControls.UI.RadCheckBoxEditor = TryCast(RadGridView3.ActiveEditor, Telerik.WinControls.UI.RadCheckBoxEditor)
+        Dim editor As Telerik.WinControls.UI.RadCheckBoxEditor = TryCast(RadGridView3.ActiveEditor, Telerik.WinControls.UI.RadCheckBoxEditor)
         RadGridView3.EndEdit()
-        If editor1 IsNot Nothing Then
-            Dim isChecked1 As Boolean = Convert.ToBoolean(editor1.Value)
-            If isChecked1 = True Then
+        If editor IsNot Nothing Then
+            Dim isChecked As Boolean = Convert.ToBoolean(editor.Value)
+            If isChecked = True Then
                 If selectFields.Exists(Function(s) s.columnName.Equals(RadGridView3.Rows(e.RowIndex).Cells(1).Value.ToString)) Then
                     ' While any column carries the "telemovel" tag, ticking a column already in
                     ' the list leaves its entry as it is. This keeps the mobile tag from being
@@ -206,9 +206,9 @@ Partial Public Class RadFormCriarConn
             End If
 
             Try
-                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                    sqlConnection1.Open()
-                    sqlConnection1.Close()
+                Using conn As New OleDb.OleDbConnection(connection)
+                    conn.Open()
+                    conn.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException
@@ -242,7 +242,6 @@ Partial Public Class RadFormCriarConn
 
     Private Sub RadDropDownList12_PopupOpening(ByVal sender As System.Object, ByVal e As System.ComponentModel.CancelEventArgs) Handles RadDropDownList12.PopupOpening
         Me.RadDropDownList12.Items.Clear()
-        Dim rt As String = ""
         ' The folder text must name an existing folder, since nothing here catches the exception
         ' thrown otherwise.
         Dim di As New IO.DirectoryInfo(RadTextBox9.Text)
@@ -286,8 +285,8 @@ Partial Public Class RadFormCriarConn
         End If
         ' The file name contains a dot, as in contactos.csv, so it must stay in brackets to be
         ' read as a single table name.
-        Dim dt3 As DataTable = GetData(strConn, String.Format("SELECT * FROM [{0}]", RadDropDownList12.Text))
-        call PreencherGrid(RadGridView4, dt3)
+        Dim dt As DataTable = GetData(strConn, String.Format("SELECT * FROM [{0}]", RadDropDownList12.Text))
+        Call PreencherGrid(RadGridView4, dt)
     End Sub
 
     Private Sub RadGridView4_CellValidated(sender As Object, e As Telerik.WinControls.UI.CellValidatedEventArgs) Handles RadGridView4.CellValidated
@@ -295,10 +294,10 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadGridView4_CellValueChanged(sender As Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView4.CellValueChanged
-        Dim editor1 As Telerik.WinControls.UI.RadCheckBoxEditor = TryCast(RadGridView4.ActiveEditor, Telerik.WinControls.UI.RadCheckBoxEditor)
-        If editor1 IsNot Nothing Then
-            Dim isChecked1 As Boolean = Convert.ToBoolean(editor1.Value)
-            If isChecked1 = True Then
+        Dim editor As Telerik.WinControls.UI.RadCheckBoxEditor = TryCast(RadGridView4.ActiveEditor, Telerik.WinControls.UI.RadCheckBoxEditor)
+        If editor IsNot Nothing Then
+            Dim isChecked As Boolean = Convert.ToBoolean(editor.Value)
+            If isChecked = True Then
                 If selectFields.Exists(Function(s) s.columnName.Equals(RadGridView4.Rows(e.RowIndex).Cells(1).Value.ToString)) Then
                     If Not selectFields.Exists(Function(s) s.columnAlias.Equals("telemovel")) Then
                         selectFields.RemoveAll(Function(s) s.columnName.Equals(RadGridView4.Rows(e.RowIndex).Cells(1).Value.ToString))
@@ -332,42 +331,42 @@ Partial Public Class RadFormCriarConn
     End Sub
 
     Private Sub RadDropDownList10_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As Telerik.WinControls.UI.Data.PositionChangedEventArgs) Handles RadDropDownList10.SelectedIndexChanged
-        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList10.Text.ToString)) Then
-            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList10.Text.ToString))
-            selectFields.Add(New ClassColumnName(RadDropDownList10.Text.ToString, "telemovel"))
+        If selectFields.Exists(Function(s) s.columnName.Equals(RadDropDownList10.Text)) Then
+            selectFields.RemoveAll(Function(s) s.columnName.Equals(RadDropDownList10.Text))
+            selectFields.Add(New ClassColumnName(RadDropDownList10.Text, "telemovel"))
         Else
-            selectFields.Add(New ClassColumnName(RadDropDownList10.Text.ToString, "telemovel"))
+            selectFields.Add(New ClassColumnName(RadDropDownList10.Text, "telemovel"))
         End If
     End Sub
 
     ''' <summary>
-    ''' tipoBd must be exactly one of the four names. Any other value leaves DropDownList1 as
+    ''' tipoBd must be exactly one of the four names. Any other value leaves mobileColumnList as
     ''' Nothing, and the next line then throws.
     ''' </summary>
     Private Sub GetFieldsExt(ByRef sFields As List(Of ClassColumnName), ByVal tipoBd As String)
 
-        Dim DropDownList1 As Telerik.WinControls.UI.RadDropDownList
+        Dim mobileColumnList As Telerik.WinControls.UI.RadDropDownList
         Select Case tipoBd
             Case "SQL Server"
                 Call GetFields(Me.RadGridView1, sFields)
-                DropDownList1 = Me.RadDropDownList4
+                mobileColumnList = Me.RadDropDownList4
             Case "Excel"
                 Call GetFields(Me.RadGridView2, sFields)
-                DropDownList1 = Me.RadDropDownList5
+                mobileColumnList = Me.RadDropDownList5
             Case "Access"
                 Call GetFields(Me.RadGridView3, sFields)
-                DropDownList1 = Me.RadDropDownList8
+                mobileColumnList = Me.RadDropDownList8
             Case "CSV"
                 Call GetFields(Me.RadGridView4, sFields)
-                DropDownList1 = Me.RadDropDownList10
+                mobileColumnList = Me.RadDropDownList10
         End Select
         ' Re-tags the chosen column as the mobile number after GetFields has cleared the tag. If
         ' the dropdown is empty, an entry with an empty name is added.
-        If sFields.Exists(Function(s) s.columnName.Equals(DropDownList1.Text.ToString)) Then
-            sFields.RemoveAll(Function(s) s.columnName.Equals(DropDownList1.Text.ToString))
-            sFields.Add(New ClassColumnName(DropDownList1.Text.ToString, "telemovel"))
+        If sFields.Exists(Function(s) s.columnName.Equals(mobileColumnList.Text)) Then
+            sFields.RemoveAll(Function(s) s.columnName.Equals(mobileColumnList.Text))
+            sFields.Add(New ClassColumnName(mobileColumnList.Text, "telemovel"))
         Else
-            sFields.Add(New ClassColumnName(DropDownList1.Text.ToString, "telemovel"))
+            sFields.Add(New ClassColumnName(mobileColumnList.Text, "telemovel"))
         End If
 
     End Sub
@@ -421,9 +420,9 @@ Partial Public Class RadFormCriarConn
             ' The text is passed unchanged to OLE DB, so it must include its own Provider.
             Dim connection As String = Me.RadTextBox11.Text
             Try
-                Using sqlConnection1 As New OleDb.OleDbConnection(connection)
-                    sqlConnection1.Open()
-                    sqlConnection1.Close()
+                Using conn As New OleDb.OleDbConnection(connection)
+                    conn.Open()
+                    conn.Close()
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException

@@ -9,7 +9,7 @@ Partial Public Class RadFormCriarConn
 
     Private Sub RadButton1_Click(sender As System.Object, e As System.EventArgs) Handles RadButton1.Click
 
-        Dim s As String = "Provider=SQLOLEDB;driver={sql server};Packet Size=4096;server=" & RadDropDownList2.Text.ToString()
+        Dim s As String = "Provider=SQLOLEDB;driver={sql server};Packet Size=4096;server=" & RadDropDownList2.Text
 
         ' RadRadioButton9 selects Windows authentication; otherwise the user and password come
         ' from RadTextBox3 and RadTextBox4.
@@ -103,11 +103,11 @@ Partial Public Class RadFormCriarConn
         ' The database list is rebuilt on every opening, but only when the credentials for the
         ' chosen mode are present. Windows login needs a server; user login also needs a user and
         ' password. Otherwise the previous items stay.
-        If RadRadioButton9.IsChecked And RadDropDownList2.Text.ToString.Length > 0 Then
+        If RadRadioButton9.IsChecked And RadDropDownList2.Text.Length > 0 Then
             RadDropDownList1.Items.Clear()
             GetDataBasesSqlServer()
 
-        ElseIf RadRadioButton10.IsChecked And RadDropDownList2.Text.ToString.Length > 0 AndAlso (RadTextBox3.Text.Length > 0 And RadTextBox4.Text.Length > 0) Then
+        ElseIf RadRadioButton10.IsChecked And RadDropDownList2.Text.Length > 0 AndAlso (RadTextBox3.Text.Length > 0 And RadTextBox4.Text.Length > 0) Then
             'sql server com utilizador
             RadDropDownList1.Items.Clear()
             GetDataBasesSqlServer()
@@ -202,8 +202,8 @@ Partial Public Class RadFormCriarConn
         Dim editor As RadCheckBoxEditor = TryCast(RadGridView1.ActiveEditor, RadCheckBoxEditor)
         If editor IsNot Nothing Then
 
-            Dim bl As Boolean = Convert.ToBoolean(editor.Value)
-            If bl = True Then
+            Dim isChecked As Boolean = Convert.ToBoolean(editor.Value)
+            If isChecked = True Then
                 ' Checking a column that is already listed replaces its entry so the alias from
                 ' cell 2 is current. This is skipped when an entry qualified as TIPPEDIDO.column
                 ' exists. Cell 1 is the column name and cell 2 is the alias.
@@ -230,12 +230,12 @@ Partial Public Class RadFormCriarConn
     ''' </summary>
     Private Sub CreateSqlSelect(selectFields As List(Of ClassColumnName))
         selectCommand = "Select "
-        For Each ClassColumnName In selectFields
-            If ClassColumnName.columnName.Equals(ClassColumnName.columnAlias) Then
-                selectCommand = String.Format("{0}{1},", selectCommand, ClassColumnName.columnName)
+        For Each item As ClassColumnName In selectFields
+            If item.columnName.Equals(item.columnAlias) Then
+                selectCommand = String.Format("{0}{1},", selectCommand, item.columnName)
             Else
 
-                selectCommand = String.Format("{0}{1} as [{2}],", selectCommand, ClassColumnName.columnName, ClassColumnName.columnAlias)
+                selectCommand = String.Format("{0}{1} as [{2}],", selectCommand, item.columnName, item.columnAlias)
             End If
 
         Next
@@ -250,9 +250,9 @@ Partial Public Class RadFormCriarConn
         ' the SELECT.
         If selectFields.Exists(Function(pair) pair.columnAlias.Equals("telemovel")) Then
             selectFields.RemoveAll(Function(pair) pair.columnAlias.Equals("telemovel"))
-            selectFields.Add(New ClassColumnName(RadDropDownList4.Text.ToString(), "telemovel"))
+            selectFields.Add(New ClassColumnName(RadDropDownList4.Text, "telemovel"))
         Else
-            selectFields.Add(New ClassColumnName(RadDropDownList4.Text.ToString(), "telemovel"))
+            selectFields.Add(New ClassColumnName(RadDropDownList4.Text, "telemovel"))
         End If
 
 
@@ -313,8 +313,8 @@ Partial Public Class RadFormCriarConn
         If RadDropDownList3.Text.Length > 0 Then
             GetFields(RadGridView1, selectFields)
             If selectFields.Count > 0 Then
-                For Each ClassColumnName In selectFields
-                    RadDropDownList4.Items.Add(ClassColumnName.columnName)
+                For Each item As ClassColumnName In selectFields
+                    RadDropDownList4.Items.Add(item.columnName)
                 Next
 
             Else
@@ -333,8 +333,7 @@ Partial Public Class RadFormCriarConn
     Private Sub RadWizard1_Finish(sender As Object, e As System.EventArgs) Handles RadWizard1.Finish
         Try
 
-            Dim stringBd As String = Nothing
-            stringBd = String.Format("{0}[SEPARADOR]{1}[SEPARADOR]0", strConn, (selectCommand))
+            Dim stringBd As String = String.Format("{0}[SEPARADOR]{1}[SEPARADOR]0", strConn, selectCommand)
             ClassFile.FileClass.WriteConfigFile(String.Format("{0}{1}.cfg", userPathConfig, RadTextBox1.Text), stringBd)
 
             MsgBox(String.Format("As configurações da Base de Dados {0} foram guardadas com sucesso!", RadTextBox1.Text), MsgBoxStyle.Information, "Sucesso!")
@@ -471,7 +470,7 @@ Partial Public Class RadFormCriarConn
 
     Private Sub RadDropDownList7_PopupOpening(sender As Object, e As System.ComponentModel.CancelEventArgs) Handles RadDropDownList7.PopupOpening
         Try
-            Dim sheets As New List(Of String)
+            Dim sheets As List(Of String)
             RadDropDownList7.Items.Clear()
 
             ' If GetExcelSheetNames returns Nothing, the loop throws and the catch leaves the list
@@ -509,16 +508,10 @@ Partial Public Class RadFormCriarConn
                 Return Nothing
             End If
 
-            Dim excelSheets(dt.Rows.Count - 1) As String
-            Dim i As Integer = 0
-
             ' Add the sheet name to the list.
             For Each row As DataRow In dt.Rows
                 names.Add(row("TABLE_NAME").ToString())
 
-            Next
-
-            For j As Integer = 0 To excelSheets.Length - 1
             Next
 
             Return names
@@ -586,10 +579,9 @@ Partial Public Class RadFormCriarConn
     Private Sub RadGridView2_CellValueChanged(sender As System.Object, e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView2.CellValueChanged
         Dim editor As RadCheckBoxEditor = TryCast(RadGridView2.ActiveEditor, RadCheckBoxEditor)
         If editor IsNot Nothing Then
-            Dim bl As Boolean = Convert.ToBoolean(editor.Value)
-            If bl = True Then
-                Dim nipcolumn As String = RadGridView2.Rows(e.RowIndex).Cells(1).Value.ToString()
-                If selectFields.Exists(Function(pair) pair.columnName.Equals(nipcolumn)) Then
+            Dim isChecked As Boolean = Convert.ToBoolean(editor.Value)
+            If isChecked = True Then
+                If selectFields.Exists(Function(pair) pair.columnName.Equals(RadGridView2.Rows(e.RowIndex).Cells(1).Value.ToString())) Then
                     If selectFields.Exists(Function(pair) pair.columnName.Equals(String.Format("{0}.{1}", TIPPEDIDO, RadGridView2.Rows(e.RowIndex).Cells(1).Value.ToString()))) = False Then
 
                         selectFields.RemoveAll(Function(pair) pair.columnName.Equals(RadGridView2.Rows(e.RowIndex).Cells(1).Value.ToString()))

@@ -8,8 +8,8 @@ Partial Public Class RadFormCriarConn
     ''' Hovering only previews a description; it does not change tipoBaseDados.
     ''' </summary>
     Private Sub RadRadioButton1_MouseHover(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles RadRadioButton8.MouseHover, RadRadioButton7.MouseHover, RadRadioButton5.MouseHover, RadRadioButton4.MouseHover, RadRadioButton6.MouseHover, RadRadioButton3.MouseHover, RadRadioButton2.MouseHover, RadRadioButton1.MouseHover
-        Dim r = DirectCast(sender, RadRadioButton)
-        Select Case r.Text
+        Dim botao = DirectCast(sender, RadRadioButton)
+        Select Case botao.Text
             Case "SQL Server"
                 RadLabel3.Text = "Criação de uma ligação a uma base de dados Microsoft SQL Server (2000, 2005, 2008)."
             Case "MySQL"
@@ -48,9 +48,9 @@ Partial Public Class RadFormCriarConn
     ''' to choose the next page. The button that a new choice clears raises this too, and is passed by.
     ''' </summary>
     Private Sub RadRadioButton1_ToggleStateChanged(ByVal sender As System.Object, ByVal args As Telerik.WinControls.UI.StateChangedEventArgs) Handles RadRadioButton8.ToggleStateChanged, RadRadioButton7.ToggleStateChanged, RadRadioButton5.ToggleStateChanged, RadRadioButton4.ToggleStateChanged, RadRadioButton6.ToggleStateChanged, RadRadioButton3.ToggleStateChanged, RadRadioButton2.ToggleStateChanged, RadRadioButton1.ToggleStateChanged
-        Dim ast = DirectCast(sender, RadRadioButton)
-        If Not ast.IsChecked Then Exit Sub
-        tipoBaseDados = ast.Text
+        Dim botao = DirectCast(sender, RadRadioButton)
+        If Not botao.IsChecked Then Exit Sub
+        tipoBaseDados = botao.Text
         Select Case tipoBaseDados
             Case "SQL Server"
                 RadLabel3.Text = "Criação de uma ligação a uma base de dados Microsoft SQL Server (2000, 2005, 2008)."
@@ -136,12 +136,12 @@ Partial Public Class RadFormCriarConn
             lastPage = 2
             ' Both the server and the database must be filled in before any connection string is
             ' built.
-            If (RadDropDownList2.Text.ToString.Length > 0) And (RadDropDownList1.Text.ToString.Length > 0) Then
+            If (RadDropDownList2.Text.Length > 0) And (RadDropDownList1.Text.Length > 0) Then
                 ' Only the server part is set here; the authentication branch completes it. With
                 ' server SRV1, database Clientes and Windows authentication, the result is
                 ' "Provider=SQLOLEDB;driver={sql server};Packet
                 ' Size=4096;server=SRV1;Trusted_Connection=Yes;database=Clientes;".
-                strConn = "Provider=SQLOLEDB;driver={sql server};Packet Size=4096;server=" & RadDropDownList2.Text.ToString
+                strConn = "Provider=SQLOLEDB;driver={sql server};Packet Size=4096;server=" & RadDropDownList2.Text
                 If RadRadioButton9.IsChecked Then
                     strConn = String.Format("{0};Trusted_Connection=Yes;database={1};", strConn, RadDropDownList1.Text)
                 ElseIf RadRadioButton10.IsChecked Then
@@ -290,11 +290,6 @@ Partial Public Class RadFormCriarConn
         ' 139 is the same position used for Windows authentication, when the user and password
         ' boxes are hidden.
         RadGroupBox6.Location = New Point(12, 139)
-        RadTextBox1.Focus()
-        RadTextBox1.Focus()
-        RadTextBox1.Focus()
-        RadTextBox1.Focus()
-        RadTextBox1.Focus()
         RadTextBox1.Focus()
         RadTextBox1.Text = ""
     End Sub
