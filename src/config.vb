@@ -17,10 +17,9 @@ Public Class config
     End Sub
 
     Private Sub LoadSavedConfig()
-        Dim str As String = ""
         Dim dir As New IO.DirectoryInfo(userPathConfig)
         Dim fi() As IO.FileInfo = dir.GetFiles("*.cfg")
-        Dim line As String
+        Dim conteudo As String
 
         cb_BaseDados.Items.Clear()
         ' The blank first item stands for no selection. cleanFields sets SelectedIndex = 0 and
@@ -31,14 +30,14 @@ Public Class config
 
         For Each fiFile As IO.FileInfo In fi
             Try
-                line = FileClass.ReadConfigFile(userPathConfig & fiFile.Name)
-                If line <> Nothing Then
+                conteudo = FileClass.ReadConfigFile(userPathConfig & fiFile.Name)
+                If conteudo <> Nothing Then
                     ' The profile name is the file name without .cfg, so "a.b.cfg" gives "a.b".
                     Dim limpExt() As String = fiFile.Name.Split(New String() {"."}, StringSplitOptions.RemoveEmptyEntries)
                     ' The file holds connection[SEPARADOR]query[SEPARADOR]0, as the save handler
                     ' writes it. The last field is not read. A file with no separator fails on
                     ' txtLine(1), and the empty Catch skips it.
-                    Dim txtLine() As String = line.Split(New String() {"[SEPARADOR]"}, StringSplitOptions.None)
+                    Dim txtLine() As String = conteudo.Split(New String() {"[SEPARADOR]"}, StringSplitOptions.None)
                     If limpExt.Length > 1 Then
                         Me.lDB.Add(New ClassConnection(IO.Path.GetFileNameWithoutExtension(fiFile.Name), txtLine(0), txtLine(1), False))
                     End If
@@ -61,8 +60,7 @@ Public Class config
         If (tb_NomeLigacao.Text <> "" Or tb_NomeLigacao.Text <> Nothing) And (connection.Text <> "" Or connection.Text <> Nothing) And (querry.Text <> "" Or querry.Text <> Nothing) Then
             nomeDB = tb_NomeLigacao.Text
             Try
-                Dim contentFile As String = Nothing
-                contentFile = String.Format("{0}[SEPARADOR]{1}[SEPARADOR]{2}", connection.Text, querry.Text, 0)
+                Dim contentFile As String = String.Format("{0}[SEPARADOR]{1}[SEPARADOR]{2}", connection.Text, querry.Text, 0)
                 ' The file is named after the profile, so saving under an existing name overwrites
                 ' it. A renamed profile gets a new file and the old one stays.
                 FileClass.WriteConfigFile(String.Format("{0}{1}.cfg", userPathConfig, nomeDB), contentFile)
@@ -99,11 +97,11 @@ Public Class config
 
         ' FindNome compares with nomeDB, so nomeDB must be set before Find. The blank entry
         ' matches nothing and clears the fields.
-        Dim temD As ClassConnection = lDB.Find(AddressOf FindNome)
-        If Not temD Is Nothing Then
-            tb_NomeLigacao.Text = temD.Nome
-            connection.Text = temD.Connection
-            querry.Text = temD.Query
+        Dim selectDb As ClassConnection = lDB.Find(AddressOf FindNome)
+        If Not selectDb Is Nothing Then
+            tb_NomeLigacao.Text = selectDb.Nome
+            connection.Text = selectDb.Connection
+            querry.Text = selectDb.Query
             alterar = True
             GravarAlteraçõesToolStripMenuItem.Enabled = True
             AssistenteConfiguraçãoToolStripMenuItem.Enabled = True
@@ -214,10 +212,10 @@ Public Class config
 
     Private Sub ApagarToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ApagarToolStripMenuItem.Click
 
-        Dim temD As ClassConnection
+        Dim selectDb As ClassConnection
         nomeDB = tb_NomeLigacao.Text
-        temD = Me.lDB.Find(AddressOf FindNome)
-        If temD IsNot Nothing AndAlso (temD.Nome <> "") Then
+        selectDb = Me.lDB.Find(AddressOf FindNome)
+        If selectDb IsNot Nothing AndAlso (selectDb.Nome <> "") Then
             If (MsgBox("Deseja apagar?", MsgBoxStyle.YesNo, "Aviso...") = MsgBoxResult.Yes) Then
                 Try
                     ' A file that can't be deleted is reported as an error below, and the reload
@@ -241,9 +239,7 @@ Public Class config
     End Sub
 
     Private Sub AssistenteConfiguraçãoToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles AssistenteConfiguraçãoToolStripMenuItem.Click
-        Dim newConnStr As String = ""
-
-        newConnStr = NewConnectionString()
+        Dim newConnStr As String = NewConnectionString()
         ' Only a non-empty result replaces the connection text.
         If newConnStr <> "" Or newConnStr <> String.Empty Then
             connection.Text = newConnStr

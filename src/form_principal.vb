@@ -77,8 +77,7 @@ Partial Public Class form_principal
     ''' </summary>
     Private Function RightEX(ByVal param As String, ByVal length As Int32) As String
 
-        Dim result As String = param.Substring(param.Length - length, length)
-        Return result
+        Return param.Substring(param.Length - length, length)
 
     End Function
 
@@ -86,7 +85,7 @@ Partial Public Class form_principal
 
     Dim alterarJanela As Boolean = False
 
-    Private Sub Form1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+    Private Sub form_principal_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         ToolStripStatusLabel1.Text = "0 Contatos - 0 Contatos Seleccionados"
 
         Me.logStatus.Text = ""
@@ -392,8 +391,7 @@ Partial Public Class form_principal
     End Function
 
     Private Function ReplaceOnStr(ByVal strTextToReplace As String, ByVal oldTxtRep As String, ByVal newTxtRep As String) As String
-        Dim replaced As String = strTextToReplace.Replace(oldTxtRep, newTxtRep)
-        Return replaced
+        Return strTextToReplace.Replace(oldTxtRep, newTxtRep)
     End Function
 
     Private Sub CreateUnboundCheckBoxColumn()
@@ -414,9 +412,7 @@ Partial Public Class form_principal
 
         nomeDB = Me.ComboBox1.Text
 
-        Dim selectDb As ClassConnection = Nothing
-
-        selectDb = lDB.Find(AddressOf FindNome)
+        Dim selectDb As ClassConnection = lDB.Find(AddressOf FindNome)
 
         If selectDb IsNot Nothing Then
             Try
@@ -467,9 +463,9 @@ Partial Public Class form_principal
             Contador = Me.RadGridView1.ColumnCount
             For i As Integer = 1 To Contador - 1
                 If selectDb.isEditable = True Then
-                    DirectCast(Me.RadGridView1.Columns(i), Telerik.WinControls.UI.GridViewDataColumn).ReadOnly = False
+                    Me.RadGridView1.Columns(i).ReadOnly = False
                 Else
-                    DirectCast(Me.RadGridView1.Columns(i), Telerik.WinControls.UI.GridViewDataColumn).ReadOnly = True
+                    Me.RadGridView1.Columns(i).ReadOnly = True
                 End If
             Next
 
@@ -568,7 +564,7 @@ Partial Public Class form_principal
 
     End Function
 
-    Private Function GetTotalSms(ByVal mensagem) As Integer
+    Private Function GetTotalSms(ByVal mensagem As String) As Integer
 
         ' Messages containing any entry of listOfStrings use totalCharSpecial. listOfStrings must
         ' be assigned first.
@@ -624,24 +620,19 @@ Partial Public Class form_principal
 
         Dim lNumbers As List(Of ClassSmsSend.ClassSmsSend) = New List(Of ClassSmsSend.ClassSmsSend)
         Dim lNumbersError As List(Of String) = New List(Of String)
-        Dim charLimitStartSending As Integer = 160
 
         If tb_mensagem.Text.Length > 0 Then
-            Dim totalMsgSend As Integer = 0
-            Dim r As Integer = 0
-
             For i = 0 To Me.RadGridView1.RowCount - 1
                 ' Cells(0) is the "Select" checkbox column from CreateUnboundCheckBoxColumn.
                 If Me.RadGridView1.Rows.Item(i).Cells.Item(0).Value = True Then
                     ' Rows whose "telemovel" has 8 characters or fewer are skipped without notice.
                     If Me.RadGridView1.Rows.Item(i).Cells.Item("telemovel").Value.ToString.Length > 8 Then
                         row = dtSms.NewRow
-                        Dim cSound As String = TagClass.ReplaceTag(tb_mensagem.Text, True, i, RadGridView1, True)
-                        lNumbers.Add(New ClassSmsSend.ClassSmsSend(Me.RadGridView1.Rows.Item(i).Cells.Item("telemovel").Value.ToString, cSound, tipoMsg))
+                        Dim smsText As String = TagClass.ReplaceTag(tb_mensagem.Text, True, i, RadGridView1, True)
+                        lNumbers.Add(New ClassSmsSend.ClassSmsSend(Me.RadGridView1.Rows.Item(i).Cells.Item("telemovel").Value.ToString, smsText, tipoMsg))
                         row("tlm") = Me.RadGridView1.Rows.Item(i).Cells.Item("telemovel").Value.ToString
-                        row("sms") = cSound
-                        r = 0
-                        row("tSms") = GetTotalSms(cSound)
+                        row("sms") = smsText
+                        row("tSms") = GetTotalSms(smsText)
                         dtSms.Rows.Add(row)
                     End If
                 End If
@@ -659,12 +650,11 @@ Partial Public Class form_principal
                     If arr(b) <> "" Or arr(b) <> Nothing Then
                         row = dtSms.NewRow
                         ' Typed numbers have no grid row; b is the position in the typed list.
-                        Dim cSound As String = TagClass.ReplaceTag(tb_mensagem.Text, True, b, RadGridView1, False)
-                        lNumbers.Add(New ClassSmsSend.ClassSmsSend(arr(b), cSound, tipoMsg))
+                        Dim smsText As String = TagClass.ReplaceTag(tb_mensagem.Text, True, b, RadGridView1, False)
+                        lNumbers.Add(New ClassSmsSend.ClassSmsSend(arr(b), smsText, tipoMsg))
                         row("tlm") = arr(b)
-                        row("sms") = cSound
-                        r = 0
-                        row("tSms") = GetTotalSms(cSound)
+                        row("sms") = smsText
+                        row("tSms") = GetTotalSms(smsText)
                         dtSms.Rows.Add(row)
                     End If
                 Next
@@ -675,11 +665,10 @@ Partial Public Class form_principal
                 Return
             End If
 
-            Dim vlrSmsDescontar As Integer = 0
             ' The charge is the part count of the typed template (numeroSms) times the recipient
             ' count, not the sum of tSms per row after tags are filled in. Example: 2 parts to 30
             ' recipients needs a balance of at least 60.
-            vlrSmsDescontar = Me.numeroSms * (lNumbers.Count)
+            Dim vlrSmsDescontar As Integer = Me.numeroSms * lNumbers.Count
             If vlrSmsDescontar <= Me.totalSms Then
 
                 FormTotalSMS.dt = dtSms
@@ -864,20 +853,20 @@ Partial Public Class form_principal
     ''' </summary>
     Private Sub Atag_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button7.Click
         If Me.ComboBox9.Text.Length > 0 Then
-            Dim [aS] As Integer = selectTbPosition
+            Dim posicao As Integer = selectTbPosition
 
-            Me.tb_mensagem.Select(0, [aS])
-            Dim valueToCheckSpace As String = Me.tb_mensagem.Text.Remove([aS], (Me.tb_mensagem.Text.Length - [aS]))
+            Me.tb_mensagem.Select(0, posicao)
+            Dim valueToCheckSpace As String = Me.tb_mensagem.Text.Remove(posicao, (Me.tb_mensagem.Text.Length - posicao))
 
             If valueToCheckSpace.EndsWith(" ") Or valueToCheckSpace = "" Or valueToCheckSpace = Nothing Then
-                tb_mensagem.Text = tb_mensagem.Text.Insert([aS], Me.ComboBox9.Text & " ")
+                tb_mensagem.Text = tb_mensagem.Text.Insert(posicao, Me.ComboBox9.Text & " ")
             Else
-                tb_mensagem.Text = tb_mensagem.Text.Insert([aS], " " & Me.ComboBox9.Text & " ")
+                tb_mensagem.Text = tb_mensagem.Text.Insert(posicao, " " & Me.ComboBox9.Text & " ")
             End If
 
             ' Setting Text moves the caret to the start, so the position kept is the one just after
             ' the tag, where the next tag goes.
-            selectTbPosition = Me.tb_mensagem.Text.IndexOf(Me.ComboBox9.Text & " ", [aS]) + Me.ComboBox9.Text.Length + 1
+            selectTbPosition = Me.tb_mensagem.Text.IndexOf(Me.ComboBox9.Text & " ", posicao) + Me.ComboBox9.Text.Length + 1
 
         Else
             MsgBox("Tem de seleccionar primeiro uma TAG.", MsgBoxStyle.Critical, "Aviso")
@@ -907,11 +896,7 @@ Partial Public Class form_principal
 
     Private Function ReplaceString(ByVal strToReplace As String, ByVal oldString As String, ByVal newString As String) As String
 
-        Dim startString As String = strToReplace
-
-        Dim fi1 As String = startString.Replace(oldString, newString)
-
-        Return fi1
+        Return strToReplace.Replace(oldString, newString)
 
     End Function
 
@@ -963,12 +948,10 @@ Partial Public Class form_principal
 
         nomeSavedSms = Me.ToolStripComboBox1.Text
 
-        Dim selectDb As SaveSms = Nothing
+        Dim selectSms As SaveSms = lSM.Find(AddressOf FindNomeSms)
 
-        selectDb = lSM.Find(AddressOf FindNomeSms)
-
-        If selectDb IsNot Nothing Then
-            Me.tb_mensagem.Text = selectDb.msg
+        If selectSms IsNot Nothing Then
+            Me.tb_mensagem.Text = selectSms.msg
             Me.ToolStripMenuItem2.Enabled = True
         Else
             Me.tb_mensagem.Text = ""
@@ -983,7 +966,6 @@ Partial Public Class form_principal
     ''' message.
     ''' </summary>
     Private Sub LoadSavedConfig()
-        Dim d As String = ""
         Dim di As New IO.DirectoryInfo(userPathConfig)
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.cfg")
         Dim fi As IO.FileInfo
@@ -995,18 +977,18 @@ Partial Public Class form_principal
 
         For Each fi In aryFi
             Try
-                Dim ax As String = FileClass.ReadConfigFile(userPathConfig & fi.Name)
-                If ax <> Nothing Then
+                Dim conteudo As String = FileClass.ReadConfigFile(userPathConfig & fi.Name)
+                If conteudo <> Nothing Then
                     Dim c As String() = New String(0) {"."}
-                    Dim chart As String() = New String(0) {"[SEPARADOR]"}
-                    Dim LineString = fi.Name.Split(c, StringSplitOptions.RemoveEmptyEntries)
-                    Dim LineArray = ax.Split(chart, StringSplitOptions.None)
-                    If LineString.Length > 1 Then
+                    Dim separador As String() = New String(0) {"[SEPARADOR]"}
+                    Dim limpExt = fi.Name.Split(c, StringSplitOptions.RemoveEmptyEntries)
+                    Dim txtLine = conteudo.Split(separador, StringSplitOptions.None)
+                    If limpExt.Length > 1 Then
 
                         Dim editavel As Boolean = False
 
                         Try
-                            If LineArray(2) = "0" Then
+                            If txtLine(2) = "0" Then
                                 editavel = False
                             Else
                                 editavel = True
@@ -1015,7 +997,7 @@ Partial Public Class form_principal
                             editavel = False
                         End Try
 
-                        Me.lDB.Add(New ClassConnection(IO.Path.GetFileNameWithoutExtension(fi.Name), LineArray(0), LineArray(1), editavel))
+                        Me.lDB.Add(New ClassConnection(IO.Path.GetFileNameWithoutExtension(fi.Name), txtLine(0), txtLine(1), editavel))
                     End If
 
                     ' The list is rebuilt after every file, so after the loop it shows every entry
@@ -1042,7 +1024,6 @@ Partial Public Class form_principal
     ''' the whole file content. Empty and unreadable files are skipped.
     ''' </summary>
     Private Sub LoadSavedSms()
-        Dim d As String = ""
         Dim di As New IO.DirectoryInfo(userPathMsg)
         Dim aryFi As IO.FileInfo() = di.GetFiles("*.sms")
         Dim fi As IO.FileInfo
@@ -1054,12 +1035,12 @@ Partial Public Class form_principal
 
         For Each fi In aryFi
             Try
-                Dim ax As String = FileClass.ReadConfigFile(userPathMsg & fi.Name)
-                If ax <> Nothing Then
+                Dim conteudo As String = FileClass.ReadConfigFile(userPathMsg & fi.Name)
+                If conteudo <> Nothing Then
                     Dim c As String() = New String(0) {"."}
-                    Dim LineString = fi.Name.Split(c, StringSplitOptions.RemoveEmptyEntries)
-                    If LineString.Length > 1 Then
-                        Me.lSM.Add(New SaveSms(IO.Path.GetFileNameWithoutExtension(fi.Name), ax))
+                    Dim limpExt = fi.Name.Split(c, StringSplitOptions.RemoveEmptyEntries)
+                    If limpExt.Length > 1 Then
+                        Me.lSM.Add(New SaveSms(IO.Path.GetFileNameWithoutExtension(fi.Name), conteudo))
                     End If
 
 
@@ -1126,7 +1107,7 @@ Partial Public Class form_principal
         Return listOfStrings.Any(AddressOf mensagem.Contains)
     End Function
 
-    Private Function SetDataCount()
+    Private Sub SetDataCount()
         Me.RadGridView1.EndEdit()
 
         Dim p1 As String = ""
@@ -1150,9 +1131,7 @@ Partial Public Class form_principal
         End If
 
         Me.ToolStripStatusLabel1.Text = String.Format("{0} Contato{1} - {2} Contato{3} Seleccionado{3}", Me.RadGridView1.RowCount, p1, numberOfSel, p2)
-
-        Return Nothing
-    End Function
+    End Sub
 
     Private Sub RadGridView1_CellValueChanged(ByVal sender As Object, ByVal e As Telerik.WinControls.UI.GridViewCellEventArgs) Handles RadGridView1.CellValueChanged
         SetDataCount()
