@@ -40,7 +40,7 @@ Public Class CarregarSms
         Dim id As String = (idUser Mod 10000).ToString("0000")
         Dim controlo As String = My.Settings.entidade & My.Settings.subentidade & id & (valor * 100).ToString("00000000")
         Dim soma As Integer = 0
-        For i As Integer = 0 To 19
+        For i As Integer = 0 To pesos.Length - 1
             soma += Val(controlo(i)) * pesos(i)
         Next
         Return My.Settings.subentidade & id & (98 - soma Mod 97).ToString("00")

@@ -15,13 +15,13 @@ Public Class CriarUser
 
                 ' Fields are joined in this order with "|#|". Phone, mobile and fax each carry a
                 ' trailing space.
-                Dim parametros_json As String = tb_nome.Text & "|#|" & tb_morada.Text & "|#|" & tb_telefone.Text & " |#|" & tb_tlm.Text & " |#|" & tb_fax.Text & " |#|" & tb_email.Text & "|#|" & tb_nif.Text & "|#|" & tb_user.Text & "|#|" & tb_pwd.Text
+                Dim parametros As String = tb_nome.Text & "|#|" & tb_morada.Text & "|#|" & tb_telefone.Text & " |#|" & tb_tlm.Text & " |#|" & tb_fax.Text & " |#|" & tb_email.Text & "|#|" & tb_nif.Text & "|#|" & tb_user.Text & "|#|" & tb_pwd.Text
 
                 Dim criarnovoUser As String = ""
                 EstadoLigacao("")
                 Try
                     EstadoLigacao("A comunicar...")
-                    criarnovoUser = ifsmsws.CriarUser(getTextEncrypted(parametros_json))
+                    criarnovoUser = ifsmsws.CriarUser(getTextEncrypted(parametros))
                     EstadoLigacao("Comunicação Terminada")
                     EstadoLigacao("A verificar...")
 

@@ -22,9 +22,9 @@ Partial Class FormTotalSMS
     'Do not modify it using the code editor.
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
-        Dim GridViewDecimalColumn16 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
-        Dim GridViewDecimalColumn17 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
-        Dim GridViewDecimalColumn18 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn1 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn2 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
+        Dim GridViewTextBoxColumn3 As Telerik.WinControls.UI.GridViewTextBoxColumn = New Telerik.WinControls.UI.GridViewTextBoxColumn()
         Me.RadGridView1 = New Telerik.WinControls.UI.RadGridView()
         Me.Label1 = New System.Windows.Forms.Label()
         Me.Button1 = New System.Windows.Forms.Button()
@@ -50,19 +50,19 @@ Partial Class FormTotalSMS
         Me.RadGridView1.MasterTemplate.AllowAddNewRow = False
         Me.RadGridView1.MasterTemplate.AllowDeleteRow = False
         Me.RadGridView1.MasterTemplate.AutoSizeColumnsMode = Telerik.WinControls.UI.GridViewAutoSizeColumnsMode.Fill
-        GridViewDecimalColumn16.FormatString = ""
-        GridViewDecimalColumn16.HeaderText = "Telemóvel"
-        GridViewDecimalColumn16.Name = "cTlm"
-        GridViewDecimalColumn16.Width = 217
-        GridViewDecimalColumn17.FormatString = ""
-        GridViewDecimalColumn17.HeaderText = "Mensagem"
-        GridViewDecimalColumn17.Name = "cMsg"
-        GridViewDecimalColumn17.Width = 217
-        GridViewDecimalColumn18.FormatString = ""
-        GridViewDecimalColumn18.HeaderText = "Nº Sms"
-        GridViewDecimalColumn18.Name = "cNSms"
-        GridViewDecimalColumn18.Width = 217
-        Me.RadGridView1.MasterTemplate.Columns.AddRange(New Telerik.WinControls.UI.GridViewDataColumn() {GridViewDecimalColumn16, GridViewDecimalColumn17, GridViewDecimalColumn18})
+        GridViewTextBoxColumn1.FormatString = ""
+        GridViewTextBoxColumn1.HeaderText = "Telemóvel"
+        GridViewTextBoxColumn1.Name = "cTlm"
+        GridViewTextBoxColumn1.Width = 217
+        GridViewTextBoxColumn2.FormatString = ""
+        GridViewTextBoxColumn2.HeaderText = "Mensagem"
+        GridViewTextBoxColumn2.Name = "cMsg"
+        GridViewTextBoxColumn2.Width = 217
+        GridViewTextBoxColumn3.FormatString = ""
+        GridViewTextBoxColumn3.HeaderText = "Nº Sms"
+        GridViewTextBoxColumn3.Name = "cNSms"
+        GridViewTextBoxColumn3.Width = 217
+        Me.RadGridView1.MasterTemplate.Columns.AddRange(New Telerik.WinControls.UI.GridViewDataColumn() {GridViewTextBoxColumn1, GridViewTextBoxColumn2, GridViewTextBoxColumn3})
         Me.RadGridView1.MasterTemplate.EnableFiltering = True
         Me.RadGridView1.Name = "RadGridView1"
         Me.RadGridView1.Padding = New System.Windows.Forms.Padding(0, 0, 0, 1)

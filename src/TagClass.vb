@@ -6,13 +6,11 @@ Public Class TagClass
 
 
     ''' <summary>
-    ''' With UseDataSet True, ds must be given and indexTable must be a valid row of ds. Without a
+    ''' With UseDataSet True, grid must be given and indexTable must be a valid row of grid. Without a
     ''' grid only the fixed tags are replaced. The result is the text with every known tag replaced.
     ''' </summary>
-    Public Shared Function ReplaceTag(ByVal TextToReplace As String, Optional ByVal BaseDados As Boolean = False, Optional ByVal indexTable As Integer = 0, Optional ByVal ds As Telerik.WinControls.UI.RadGridView = Nothing, Optional ByVal UseDataSet As Boolean = False)
+    Public Shared Function ReplaceTag(ByVal TextToReplace As String, Optional ByVal BaseDados As Boolean = False, Optional ByVal indexTable As Integer = 0, Optional ByVal grid As Telerik.WinControls.UI.RadGridView = Nothing, Optional ByVal UseDataSet As Boolean = False) As String
 
-
-        Dim replace As String = Nothing
 
 
         ' Column tags are replaced before any date tag. A column whose header is, for example,
@@ -21,11 +19,11 @@ Public Class TagClass
         If UseDataSet Then
 
             ''Colunas
-            Dim colunas(ds.ColumnCount - 1) As String
+            Dim colunas(grid.ColumnCount - 1) As String
             ' Starts at 1, so column 0 never becomes a tag and colunas(0) stays Nothing. When the
             ' grid has no columns the array is empty and both loops do nothing.
-            For x = 1 To ds.ColumnCount - 1
-                colunas(x) = ds.Columns(x).HeaderText
+            For x = 1 To grid.ColumnCount - 1
+                colunas(x) = grid.Columns(x).HeaderText
             Next
 
 
@@ -34,7 +32,7 @@ Public Class TagClass
             For x = 1 To colunas.Length - 1
                 ' The header text is also the key into Cells. A Nothing or DBNull cell gives an
                 ' empty string through Convert.ToString.
-                Dim repcoluna As String = Convert.ToString(ds.Rows(indexTable).Cells(colunas(x)).Value)
+                Dim repcoluna As String = Convert.ToString(grid.Rows(indexTable).Cells(colunas(x)).Value)
                 TextToReplace = TextToReplace.Replace("[" & colunas(x) & "]", repcoluna)
 
                 ' Only the header's own casing and its all-upper and all-lower forms match. A
@@ -45,13 +43,13 @@ Public Class TagClass
 
             Next
 
-        ElseIf ds IsNot Nothing Then
+        ElseIf grid IsNot Nothing Then
 
 
             ''Colunas
-            Dim colunas(ds.ColumnCount - 1) As String
-            For x = 1 To ds.ColumnCount - 1
-                colunas(x) = ds.Columns(x).HeaderText
+            Dim colunas(grid.ColumnCount - 1) As String
+            For x = 1 To grid.ColumnCount - 1
+                colunas(x) = grid.Columns(x).HeaderText
             Next
 
             ' Without row data the column tags are removed rather than left as literal brackets in
@@ -229,74 +227,74 @@ Public Class TagClass
 
 
         ''upper
-        TextToReplace = TextToReplace.Replace("[ANO]".ToUpper, DateTime.Now.ToString("yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO]", DateTime.Now.ToString("yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-1]".ToUpper, DateTime.Now.AddYears(-1).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-1-MES-DIA]".ToUpper, DateTime.Now.AddYears(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-1]", DateTime.Now.AddYears(-1).ToString("yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-1-MES-DIA]", DateTime.Now.AddYears(-1).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-2]".ToUpper, DateTime.Now.AddYears(-2).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-2-MES-DIA]".ToUpper, DateTime.Now.AddYears(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-2]", DateTime.Now.AddYears(-2).ToString("yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-2-MES-DIA]", DateTime.Now.AddYears(-2).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-3]".ToUpper, DateTime.Now.AddYears(-3).ToString("yyyy"))
-        TextToReplace = TextToReplace.Replace("[ANO-3-MES-DIA]".ToUpper, DateTime.Now.AddYears(-3).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-3]", DateTime.Now.AddYears(-3).ToString("yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-3-MES-DIA]", DateTime.Now.AddYears(-3).ToString("dd-MM-yyyy"))
 
 
         ' códigos mes
-        TextToReplace = TextToReplace.Replace("[ANO-MES]".ToUpper, DateTime.Now.ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-1]".ToUpper, DateTime.Now.AddMonths(-1).ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-1-DIA]".ToUpper, DateTime.Now.AddMonths(-1).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES]", DateTime.Now.ToString("yyyy-MM"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-1]", DateTime.Now.AddMonths(-1).ToString("yyyy-MM"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-1-DIA]", DateTime.Now.AddMonths(-1).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-MES-2]".ToUpper, DateTime.Now.AddMonths(-2).ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-2-DIA]".ToUpper, DateTime.Now.AddMonths(-2).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-2]", DateTime.Now.AddMonths(-2).ToString("yyyy-MM"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-2-DIA]", DateTime.Now.AddMonths(-2).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-MES-3]".ToUpper, DateTime.Now.AddMonths(-3).ToString("yyyy-MM"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-3-DIA]".ToUpper, DateTime.Now.AddMonths(-3).ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-3]", DateTime.Now.AddMonths(-3).ToString("yyyy-MM"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-3-DIA]", DateTime.Now.AddMonths(-3).ToString("dd-MM-yyyy"))
 
-        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA]".ToUpper, DateTime.Now.ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-1]".ToUpper, DateTime.Now.AddDays(-1).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-2]".ToUpper, DateTime.Now.AddDays(-2).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-3]".ToUpper, DateTime.Now.AddDays(-3).ToString("yyyy-MM-dd"))
-
-
-        TextToReplace = TextToReplace.Replace("[DATA]".ToUpper, DateTime.Now.ToString("dd-MM-yyyy"))
-        TextToReplace = TextToReplace.Replace("[DATAHORA]".ToUpper, DateTime.Now.ToString())
-
-        TextToReplace = TextToReplace.Replace("[DIA]".ToUpper, DateTime.Now.ToString("dd"))
-
-        TextToReplace = TextToReplace.Replace("[DIA-1]".ToUpper, DateTime.Now.AddDays(-1).ToString("dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-1-MES-ANO]".ToUpper, DateTime.Now.AddDays(-1).ToString("dd-MM-yyyy"))
-
-        TextToReplace = TextToReplace.Replace("[DIA-2]".ToUpper, DateTime.Now.AddDays(-2).ToString("dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-2-MES-ANO]".ToUpper, DateTime.Now.AddDays(-2).ToString("dd-MM-yyyy"))
-
-        TextToReplace = TextToReplace.Replace("[DIA-3]".ToUpper, DateTime.Now.AddDays(-3).ToString("dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-3-MES-ANO]".ToUpper, DateTime.Now.AddDays(-3).ToString("dd-MM-yyyy"))
-
-        TextToReplace = TextToReplace.Replace("[DIA-MES-1-ANO]".ToUpper, DateTime.Now.AddMonths(-1).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-2-ANO]".ToUpper, DateTime.Now.AddMonths(-2).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-3-ANO]".ToUpper, DateTime.Now.AddMonths(-3).ToString("yyyy-MM-dd"))
-
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-1]".ToUpper, DateTime.Now.AddYears(-1).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-2]".ToUpper, DateTime.Now.AddYears(-2).ToString("yyyy-MM-dd"))
-        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-3]".ToUpper, DateTime.Now.AddYears(-3).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA]", DateTime.Now.ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-1]", DateTime.Now.AddDays(-1).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-2]", DateTime.Now.AddDays(-2).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[ANO-MES-DIA-3]", DateTime.Now.AddDays(-3).ToString("yyyy-MM-dd"))
 
 
-        TextToReplace = TextToReplace.Replace("[HORA]".ToUpper, DateTime.Now.ToString("hh:mm:ss"))
-        TextToReplace = TextToReplace.Replace("[MES]".ToUpper, DateTime.Now.ToString("MM"))
+        TextToReplace = TextToReplace.Replace("[DATA]", DateTime.Now.ToString("dd-MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[DATAHORA]", DateTime.Now.ToString())
+
+        TextToReplace = TextToReplace.Replace("[DIA]", DateTime.Now.ToString("dd"))
+
+        TextToReplace = TextToReplace.Replace("[DIA-1]", DateTime.Now.AddDays(-1).ToString("dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-1-MES-ANO]", DateTime.Now.AddDays(-1).ToString("dd-MM-yyyy"))
+
+        TextToReplace = TextToReplace.Replace("[DIA-2]", DateTime.Now.AddDays(-2).ToString("dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-2-MES-ANO]", DateTime.Now.AddDays(-2).ToString("dd-MM-yyyy"))
+
+        TextToReplace = TextToReplace.Replace("[DIA-3]", DateTime.Now.AddDays(-3).ToString("dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-3-MES-ANO]", DateTime.Now.AddDays(-3).ToString("dd-MM-yyyy"))
+
+        TextToReplace = TextToReplace.Replace("[DIA-MES-1-ANO]", DateTime.Now.AddMonths(-1).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-2-ANO]", DateTime.Now.AddMonths(-2).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-3-ANO]", DateTime.Now.AddMonths(-3).ToString("yyyy-MM-dd"))
+
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-1]", DateTime.Now.AddYears(-1).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-2]", DateTime.Now.AddYears(-2).ToString("yyyy-MM-dd"))
+        TextToReplace = TextToReplace.Replace("[DIA-MES-ANO-3]", DateTime.Now.AddYears(-3).ToString("yyyy-MM-dd"))
+
+
+        TextToReplace = TextToReplace.Replace("[HORA]", DateTime.Now.ToString("hh:mm:ss"))
+        TextToReplace = TextToReplace.Replace("[MES]", DateTime.Now.ToString("MM"))
 
 
         'códigos valores meses
-        TextToReplace = TextToReplace.Replace("[MES-1]".ToUpper, DateTime.Now.AddMonths(-1).ToString("MM"))
-        TextToReplace = TextToReplace.Replace("[MES-1-ANO]".ToUpper, DateTime.Now.AddMonths(-1).ToString("MM-yyyy"))
-        TextToReplace = TextToReplace.Replace("[MES-2]".ToUpper, DateTime.Now.AddMonths(-2).ToString("MM"))
-        TextToReplace = TextToReplace.Replace("[MES-2-ANO]".ToUpper, DateTime.Now.AddMonths(-2).ToString("MM-yyyy"))
-        TextToReplace = TextToReplace.Replace("[MES-3]".ToUpper, DateTime.Now.AddMonths(-3).ToString("MM"))
-        TextToReplace = TextToReplace.Replace("[MES-3-ANO]".ToUpper, DateTime.Now.AddMonths(-3).ToString("MM-yyyy"))
-        TextToReplace = TextToReplace.Replace("[MES-ANO]".ToUpper, DateTime.Now.ToString("MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[MES-1]", DateTime.Now.AddMonths(-1).ToString("MM"))
+        TextToReplace = TextToReplace.Replace("[MES-1-ANO]", DateTime.Now.AddMonths(-1).ToString("MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[MES-2]", DateTime.Now.AddMonths(-2).ToString("MM"))
+        TextToReplace = TextToReplace.Replace("[MES-2-ANO]", DateTime.Now.AddMonths(-2).ToString("MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[MES-3]", DateTime.Now.AddMonths(-3).ToString("MM"))
+        TextToReplace = TextToReplace.Replace("[MES-3-ANO]", DateTime.Now.AddMonths(-3).ToString("MM-yyyy"))
+        TextToReplace = TextToReplace.Replace("[MES-ANO]", DateTime.Now.ToString("MM-yyyy"))
 
 
         ' Tags not listed here stay in the text unchanged, including column tags whose header is
-        ' not in ds.
+        ' not in grid.
         Return TextToReplace
 
     End Function

@@ -9,11 +9,9 @@ Public Class splash
         Return strTextToReplace.Replace(oldTxtRep, newTxtRep)
     End Function
     Private Function RightEX(ByVal param As String, ByVal length As Integer) As String
-        Dim result As String
         ' Throws ArgumentOutOfRangeException when length exceeds param.Length, so callers pad with
         ' "0000" first. Example: RightEX("00003", 2) gives "03".
-        result = param.Substring(param.Length - length, length)
-        Return result
+        Return param.Substring(param.Length - length, length)
     End Function
 #End Region
 
@@ -27,8 +25,7 @@ Public Class splash
             ' The path is relative to the current directory. A delete that fails, for example on a
             ' locked file, is ignored.
             If (System.IO.File.Exists("VALREVO_OLD.exe")) Then
-                Dim oldFile As String = "VALREVO_OLD.exe"
-                System.IO.File.Delete(oldFile)
+                System.IO.File.Delete("VALREVO_OLD.exe")
             End If
         Catch
 
@@ -127,8 +124,6 @@ Public Class splash
         End If
         tb_user.Focus()
         tb_pwd.Focus()
-        tb_pwd.Focus()
-        tb_pwd.Focus()
         tb_pwd.Text = ""
     End Sub
 
@@ -147,12 +142,12 @@ Public Class splash
         makeLogin()
     End Sub
     Private Sub r_Logs(ByVal msg As String)
-        Dim tam As String
+        Dim currText As String
         ' Newest entries go on top of the existing log text.
-        tam = logs.log.Text
+        currText = logs.log.Text
         logs.log.Text = ""
-        tam = DateTime.Now & " - " & msg & Environment.NewLine & tam
-        logs.log.Text = tam
+        currText = DateTime.Now & " - " & msg & Environment.NewLine & currText
+        logs.log.Text = currText
     End Sub
 
     Private Sub bt_sair_Click(ByVal sender As Object, ByVal e As EventArgs) Handles bt_sair.Click
@@ -208,13 +203,13 @@ Public Class splash
                 userAuthResult = ifsmsws.UserAuth(Encrypt.getTextEncrypted(tb_user.Text, tb_pwd.Text.ToLower, DateTime.Now.ToString("dd-MM-yyyy")))
                 ' Codes 0x0 to 0x2 must match exactly. 0x3 to 0x5 only need to appear somewhere in
                 ' the reply and are tested in this order.
-                If (userAuthResult.ToString = "0x0") Then
+                If (userAuthResult = "0x0") Then
                     PLoading.Hide()
                     TableLayoutPanel2.Controls.Add(pValrevo, 0, 2)
                     pValrevo.Dock = DockStyle.Fill
                     pValrevo.Show()
                     MessageBox.Show("O utilizador está mal escrito ou não existe!", "Erro", MessageBoxButtons.OK, MessageBoxIcon.Error)
-                ElseIf (userAuthResult.ToString = "0x1") Then
+                ElseIf (userAuthResult = "0x1") Then
                     Password.ifsmsws = ifsmsws
                     Password.user = tb_user.Text
                     Password.ShowDialog()
@@ -223,7 +218,7 @@ Public Class splash
                     TableLayoutPanel2.Controls.Add(pValrevo, 0, 2)
                     pValrevo.Dock = DockStyle.Fill
                     pValrevo.Show()
-                ElseIf (userAuthResult.ToString = "0x2") Then
+                ElseIf (userAuthResult = "0x2") Then
                     PLoading.Hide()
                     TableLayoutPanel2.Controls.Add(pValrevo, 0, 2)
                     pValrevo.Dock = DockStyle.Fill
