@@ -58,7 +58,7 @@ Partial Public Class RadFormCriarConn
 
                     ' The code treats this error code as a password-required failure. Ticking the
                     ' box makes the password group visible.
-                    If ex.ErrorCode = ("-2147217843") Then
+                    If ex.ErrorCode = -2147217843 Then
                         MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
                         RadCheckBox2.Checked = True
                         Exit Sub
@@ -82,7 +82,7 @@ Partial Public Class RadFormCriarConn
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException
-                If ex.ErrorCode = ("-2147217843") Then
+                If ex.ErrorCode = -2147217843 Then
                     MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
                     RadCheckBox2.Checked = True
                 Else
@@ -212,7 +212,7 @@ Partial Public Class RadFormCriarConn
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException
-                If ex.ErrorCode = ("-2147217843") Then
+                If ex.ErrorCode = -2147217843 Then
                     MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
                     RadCheckBox2.Checked = True
                 Else
@@ -426,7 +426,7 @@ Partial Public Class RadFormCriarConn
                     MsgBox("Ligação realizada com sucesso!", MsgBoxStyle.Information, "Sucesso...")
                 End Using
             Catch ex As OleDbException
-                If ex.ErrorCode = ("-2147217843") Then
+                If ex.ErrorCode = -2147217843 Then
                     MsgBox("A Base de Dados necessita de uma password!", MsgBoxStyle.Information, "Aviso...")
                     RadCheckBox2.Checked = True
                 Else
