@@ -556,8 +556,8 @@ Partial Public Class form_principal
     ''' List.Find takes a one-argument predicate, so the name to match travels in nomeDB, which must
     ''' be set just before Find. The match is exact and case-sensitive.
     ''' </summary>
-    Private Function FindNome(ByVal bk As ClassConnection) As Boolean
-        If bk.Nome = nomeDB Then
+    Private Function FindNome(ByVal ligacao As ClassConnection) As Boolean
+        If ligacao.Nome = nomeDB Then
             Return True
         End If
         Return False
@@ -937,8 +937,8 @@ Partial Public Class form_principal
     ''' <summary>
     ''' Same pattern as FindNome, reading nomeSavedSms.
     ''' </summary>
-    Private Function FindNomeSms(ByVal bk As SaveSms) As Boolean
-        If bk.nomeSms = nomeSavedSms Then
+    Private Function FindNomeSms(ByVal sms As SaveSms) As Boolean
+        If sms.nomeSms = nomeSavedSms Then
             Return True
         End If
         Return False
