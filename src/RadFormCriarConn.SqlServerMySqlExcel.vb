@@ -66,8 +66,9 @@ Partial Public Class RadFormCriarConn
     Private Sub GetDataBasesSqlServer()
         Try
             ' Any failure leaves the list as it is and shows no message. The server may be typed
-            ' rather than picked from the list.
-            If RadRadioButton9.IsChecked And RadDropDownList2.Text.Length > 0 Then
+            ' rather than picked from the list; with no server named no connection is tried.
+            If RadDropDownList2.Text.Length = 0 Then Return
+            If RadRadioButton9.IsChecked Then
 
                 SqlCon = New SqlConnection(String.Format("server={0};Trusted_Connection=Yes", RadDropDownList2.Text))
             Else
